@@ -1,0 +1,65 @@
+Partial Class Cylator
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TextBox_Determined_C_Trim_Value As System.Windows.Forms.TextBox
+    Friend WithEvents Button_Reader_Clear As System.Windows.Forms.Button
+    Friend WithEvents Button_Write_Reader_Status_to_XML As System.Windows.Forms.Button
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents Button_Read_Reader_Status_from_XML As System.Windows.Forms.Button
+    Friend WithEvents TabPage_Script As System.Windows.Forms.TabPage
+    Friend WithEvents TB_Script_Out As System.Windows.Forms.TextBox
+    Friend WithEvents TB_Script_In As System.Windows.Forms.TextBox
+    Friend WithEvents Button_TabPage_Script_Execute As System.Windows.Forms.Button
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Button_TabPage_Script_Clear_Out As System.Windows.Forms.Button
+    Friend WithEvents Button_TabPage_Script_Clear_In As System.Windows.Forms.Button
+    Friend WithEvents CloseCOMPortToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Button_Restore_Reader_Status_to_XML As System.Windows.Forms.Button
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents TabPage1_EMV As System.Windows.Forms.TabPage
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
+    Friend WithEvents TB_EMV_Reader_RX As System.Windows.Forms.TextBox
+    Friend WithEvents TB_EMV_Reader_Command As System.Windows.Forms.TextBox
+    Friend WithEvents Button_EMV_Reader_Send As System.Windows.Forms.Button
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents TB_EMV_Reader_RX_Reference As System.Windows.Forms.TextBox
+    Friend WithEvents CB_EMV_Reader_Continuous As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents TB_EMV_LoopCount As System.Windows.Forms.TextBox
+    Friend WithEvents TB_EMV_ErrorCount As System.Windows.Forms.TextBox
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox
+    Friend WithEvents CheckBox_EMV_FirstResponseReference As System.Windows.Forms.CheckBox
+    Friend WithEvents ComboBox_EMV_SelectCommand As System.Windows.Forms.ComboBox
+    Friend WithEvents CB_EMV_Reader_StopOnError As System.Windows.Forms.CheckBox
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Button_Xoff As System.Windows.Forms.Button
+    Friend WithEvents Button_Xon As System.Windows.Forms.Button
+    Friend WithEvents Button_Reader_Xon As System.Windows.Forms.Button
+    Friend WithEvents Button_Reader_Xoff As System.Windows.Forms.Button
+    Friend WithEvents TabPage_DSTAES As System.Windows.Forms.TabPage
+    Friend WithEvents CB_DSTAES_Command As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_DSTAES_Param4 As System.Windows.Forms.Label
+    Friend WithEvents Label_DSTAES_Param3 As System.Windows.Forms.Label
+    Friend WithEvents Label_DSTAES_Param2 As System.Windows.Forms.Label
+    Friend WithEvents Label_DSTAES_Param1 As System.Windows.Forms.Label
+    Friend WithEvents TB_DSTAES_Param4 As System.Windows.Forms.TextBox
+    Friend WithEvents TB_DSTAES_Param3 As System.Windows.Forms.TextBox
+    Friend WithEvents TB_DSTAES_Param2 As System.Windows.Forms.TextBox
+    Friend WithEvents TB_DSTAES_Param1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label_DSTAES_Cmd As System.Windows.Forms.Label
+    Friend WithEvents Button_DSTAES_Send As System.Windows.Forms.Button
+    Friend WithEvents Label_DSTAES_Transponder_Downlink As System.Windows.Forms.Label
+
+End Class

@@ -1,0 +1,5 @@
+Partial Public Class Cylator
+    Inherits System.Windows.Forms.Form
+
+
+End Class
