@@ -254,7 +254,7 @@ Partial Public Class Cylator
         Next HexIndex
 
         ' "?" is returned both for a failed exchange and for a reply whose first byte is not 1.
-        return_value = Send_Receive_Bin_COM(Reader_Data_Structure, 30, 500, Reader_Response_Structure)
+        return_value = SerialUtil.Send_Receive_Bin_COM(Reader_Data_Structure, 30, 500, Reader_Response_Structure)
 
         If Not return_value Then
 
@@ -369,7 +369,7 @@ Partial Public Class Cylator
         ' RX_String keeps the caller's value on a communication error or when the first response
         ' byte is not 1. Callers pass "" and then see a length mismatch. CheckBCC is still called
         ' in those cases.
-        If Not Send_Receive_Bin_COM(Reader_Data_Structure, 30, 100, Reader_Response_Structure) Then
+        If Not SerialUtil.Send_Receive_Bin_COM(Reader_Data_Structure, 30, 100, Reader_Response_Structure) Then
 
             TB_ESR_RX_Data.Text = "Communication Error"
 

@@ -15,7 +15,7 @@ Imports System.Reflection
 <Assembly: System.Reflection.AssemblyCompanyAttribute("Cylator"),  _
  Assembly: System.Reflection.AssemblyConfigurationAttribute("Debug"),  _
  Assembly: System.Reflection.AssemblyFileVersionAttribute("1.0.0.0"),  _
- Assembly: System.Reflection.AssemblyInformationalVersionAttribute("1.0.0+c7753e42191e0d23d556036d7f2c7f0913af6c83"),  _
+ Assembly: System.Reflection.AssemblyInformationalVersionAttribute("1.0.0+b54b0d7948f06d98ba68066a5b9589eae1b2594f"),  _
  Assembly: System.Reflection.AssemblyProductAttribute("Cylator"),  _
  Assembly: System.Reflection.AssemblyTitleAttribute("Cylator"),  _
  Assembly: System.Reflection.AssemblyVersionAttribute("1.0.0.0"),  _
