@@ -15,7 +15,7 @@ Imports System.Reflection
 <Assembly: System.Reflection.AssemblyCompanyAttribute("Cylator"),  _
  Assembly: System.Reflection.AssemblyConfigurationAttribute("Debug"),  _
  Assembly: System.Reflection.AssemblyFileVersionAttribute("1.0.0.0"),  _
- Assembly: System.Reflection.AssemblyInformationalVersionAttribute("1.0.0+b54b0d7948f06d98ba68066a5b9589eae1b2594f"),  _
+ Assembly: System.Reflection.AssemblyInformationalVersionAttribute("1.0.0+81ca26fbdfb161483c61e7ee1b0a6b80d1f3443c"),  _
  Assembly: System.Reflection.AssemblyProductAttribute("Cylator"),  _
  Assembly: System.Reflection.AssemblyTitleAttribute("Cylator"),  _
  Assembly: System.Reflection.AssemblyVersionAttribute("1.0.0.0"),  _
