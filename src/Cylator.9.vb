@@ -40,7 +40,9 @@ Partial Public Class Cylator
         Dim ReaderReply As String
         Dim Status As Integer
 
-        ' The hidden legacy control keeps its default charge-only read frame (01 02 08 32 38).
+        ' The hidden legacy control builds its frame with the CMD2 page still enabled while it is
+        ' constructed; an update rebuilds its default charge-only read frame (01 02 08 32 38).
+        ClsLegacy_Cylator_LMP1.UpdateProtocol = True
         ReaderReply = SendReceive_ReaderCommand(ClsLegacy_Cylator_LMP1.ProtocolString)
 
         Button_ISO18_Prog.Enabled = False
