@@ -15,6 +15,12 @@ Public Class clsSerialUtil
         ' checkbox ticked.
         ComWindow.Hide()
         ComWindow.TopMost = CheckBox_AlwaysOnTop.Checked
+        ' Restores the port saved by CB_Comport_SelectedIndexChanged.
+        Dim SavedPort As Object = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Cylator_MRD2", "Port", Nothing)
+        If SavedPort IsNot Nothing Then
+            PortName = SavedPort
+            CB_Comport.Text = SavedPort
+        End If
     End Sub
 
     ''' <summary>

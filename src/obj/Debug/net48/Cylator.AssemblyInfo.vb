@@ -15,7 +15,7 @@ Imports System.Reflection
 <Assembly: System.Reflection.AssemblyCompanyAttribute("Cylator"),  _
  Assembly: System.Reflection.AssemblyConfigurationAttribute("Debug"),  _
  Assembly: System.Reflection.AssemblyFileVersionAttribute("1.0.0.0"),  _
- Assembly: System.Reflection.AssemblyInformationalVersionAttribute("1.0.0+81ca26fbdfb161483c61e7ee1b0a6b80d1f3443c"),  _
+ Assembly: System.Reflection.AssemblyInformationalVersionAttribute("1.0.0+9c823a484a6ec83467217fca3238b2e578a6a3aa"),  _
  Assembly: System.Reflection.AssemblyProductAttribute("Cylator"),  _
  Assembly: System.Reflection.AssemblyTitleAttribute("Cylator"),  _
  Assembly: System.Reflection.AssemblyVersionAttribute("1.0.0.0"),  _
