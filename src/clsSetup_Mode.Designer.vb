@@ -44,7 +44,7 @@ Partial Class clsSetup_Mode
         Me.GroupBox_Register.Controls.Add(Me.ComboBox_Register)
         Me.GroupBox_Register.Location = New System.Drawing.Point(0, 0)
         Me.GroupBox_Register.Name = "GroupBox_Register"
-        Me.GroupBox_Register.Size = New System.Drawing.Size(569, 60)
+        Me.GroupBox_Register.Size = New System.Drawing.Size(480, 60)
         Me.GroupBox_Register.TabIndex = 0
         Me.GroupBox_Register.TabStop = False
         Me.GroupBox_Register.Text = "Setup Register"
@@ -67,7 +67,7 @@ Partial Class clsSetup_Mode
         Me.GroupBox_Access.Controls.Add(Me.TextBox_Value)
         Me.GroupBox_Access.Location = New System.Drawing.Point(0, 70)
         Me.GroupBox_Access.Name = "GroupBox_Access"
-        Me.GroupBox_Access.Size = New System.Drawing.Size(569, 80)
+        Me.GroupBox_Access.Size = New System.Drawing.Size(480, 80)
         Me.GroupBox_Access.TabIndex = 1
         Me.GroupBox_Access.TabStop = False
         Me.GroupBox_Access.Text = "Read / Write"
@@ -121,7 +121,7 @@ Partial Class clsSetup_Mode
         Me.GroupBox_Reply.Controls.Add(Me.TextBox_Decoded)
         Me.GroupBox_Reply.Location = New System.Drawing.Point(0, 160)
         Me.GroupBox_Reply.Name = "GroupBox_Reply"
-        Me.GroupBox_Reply.Size = New System.Drawing.Size(569, 240)
+        Me.GroupBox_Reply.Size = New System.Drawing.Size(480, 200)
         Me.GroupBox_Reply.TabIndex = 2
         Me.GroupBox_Reply.TabStop = False
         Me.GroupBox_Reply.Text = "Reader Reply"
@@ -140,7 +140,7 @@ Partial Class clsSetup_Mode
         Me.TextBox_Reply.Location = New System.Drawing.Point(16, 40)
         Me.TextBox_Reply.Name = "TextBox_Reply"
         Me.TextBox_Reply.ReadOnly = True
-        Me.TextBox_Reply.Size = New System.Drawing.Size(537, 20)
+        Me.TextBox_Reply.Size = New System.Drawing.Size(448, 20)
         Me.TextBox_Reply.TabIndex = 1
         '
         'Label_Decoded
@@ -159,7 +159,7 @@ Partial Class clsSetup_Mode
         Me.TextBox_Decoded.Name = "TextBox_Decoded"
         Me.TextBox_Decoded.ReadOnly = True
         Me.TextBox_Decoded.ScrollBars = System.Windows.Forms.ScrollBars.Both
-        Me.TextBox_Decoded.Size = New System.Drawing.Size(537, 140)
+        Me.TextBox_Decoded.Size = New System.Drawing.Size(448, 100)
         Me.TextBox_Decoded.TabIndex = 3
         Me.TextBox_Decoded.WordWrap = False
         '

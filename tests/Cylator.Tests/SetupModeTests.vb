@@ -43,7 +43,7 @@ Public Class SetupModeTests
     Public Sub SetupModeRepliesThatAreNotAValue()
         OnSetupTab(Sub(f, sm)
                        ' Button_Send hands Mid("RX error", 5, 2) on a failed exchange.
-                       sm.ReturnValues = "er"
+                       sm.ReturnValues = "rr"
                        Assert.Equal("Communication error", sm.TextBox_Decoded.Text)
 
                        ' SIG_IN_0 is a 1-byte register read in the short form.
