@@ -17,7 +17,7 @@ int ioctl(int fd, unsigned long request, ...)
     va_list ap;
     void *arg;
     struct stat st;
-    int rc;
+    int rc, saved = errno;
 
     va_start(ap, request);
     arg = va_arg(ap, void *);
@@ -30,7 +30,7 @@ int ioctl(int fd, unsigned long request, ...)
         fstat(fd, &st) == 0 && S_ISCHR(st.st_mode) && major(st.st_rdev) >= 136 && major(st.st_rdev) <= 143) {
         if (request == TIOCMGET)
             *(int *)arg = TIOCM_DTR | TIOCM_RTS | TIOCM_CTS | TIOCM_DSR | TIOCM_CD;
-        errno = 0;
+        errno = saved;
         return 0;
     }
     return rc;
