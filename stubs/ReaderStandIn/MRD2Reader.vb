@@ -157,7 +157,8 @@ Public Class MRD2Reader
     End Function
 
     ''' <summary>Bit sequence: CMD1 CMD2 CMD3 [PB1 2] [PB2 2] [NBITS data] NRX. The downlink is
-    ''' taken as a DST-AES frame; the reply is NRX raw bytes (S2 = 80h).</summary>
+    ''' taken as a DST-AES frame; without one the R/W transponder answers the charge with its
+    ''' memory. The reply is NRX raw bytes (S2 = 80h).</summary>
     Private Function Bsp(ByVal p() As Byte) As Byte()
         Dim i = 3 + If((p(0) And &H8) <> 0, 2, 0) + If((p(0) And &H20) <> 0, 2, 0)
         Dim dl() As Byte = {}
@@ -165,7 +166,7 @@ Public Class MRD2Reader
             dl = p.Skip(i + 1).Take((p(i) + 7) \ 8).ToArray()
             i += 1 + dl.Length
         End If
-        Dim up = DstAes(dl)
+        Dim up = If(dl.Length = 0, Id, DstAes(dl))
         If up Is Nothing Then Return {&H20, 0}                  ' no transponder answered
         ReDim Preserve up(p(i) - 1)
         Return Cat({0, &H80}, up)
