@@ -1,5 +1,5 @@
 #!/bin/bash
-# Runs a command with the MRD2 reader stand-in on COM1 (the reader itself stands in here).
+# Runs a command against the stand-in for the MRD2 reader, which answers on COM1.
 #   stubs/run-with-reader.sh COMMAND [ARGS...]
 # socat joins a pseudo-terminal to the stand-in's stdin/stdout; the pty is linked as COM1 in the
 # current directory and in each directory of COM1_DIRS (colon separated), since Mono opens port
