@@ -20,35 +20,49 @@ Public Class SetupModeTests
     End Sub
 
     <Fact>
-    Public Sub SetupModeBuildsRegisterFramesAndDecodesTheReply()
+    Public Sub SetupModeReadsAndWritesTheReaderThroughSend()
         OnSetupTab(Sub(f, sm)
+                       Assert.True(IO.File.Exists("COM1"), "COM1 missing: run through stubs/run-with-reader.sh")
                        Assert.Equal("0102830081", f.TB_MR_TX_Data.Text)
-                       sm.ReturnValues = "0207"
+                       f.Button_Send.PerformClick()
+                       Assert.Equal("0207", sm.TextBox_Reply.Text)
                        Assert.Contains("V2.07", sm.TextBox_Decoded.Text)
 
                        Pick(sm, "45")
-                       Assert.Equal("01038345FF3A", f.TB_MR_TX_Data.Text)
                        sm.RadioButton_Write.Checked = True
                        sm.TextBox_Value.Text = "0a"
                        Assert.Equal("0A", sm.TextBox_Value.Text)
                        Assert.Equal("010383450ACF", f.TB_MR_TX_Data.Text)
-
                        sm.TextBox_Value.Text = "0G"
                        Assert.Equal(Drawing.Color.Tomato, sm.TextBox_Value.BackColor)
                        Assert.Equal("010383450ACF", f.TB_MR_TX_Data.Text)
+                       f.Button_Send.PerformClick()
+                       Assert.Equal("Write accepted", sm.TextBox_Decoded.Text)
+
+                       sm.RadioButton_Read.Checked = True
+                       Assert.Equal("01038345FF3A", f.TB_MR_TX_Data.Text)
+                       f.Button_Send.PerformClick()
+                       Assert.Equal("0A", sm.TextBox_Reply.Text)
+                       Assert.Contains("10ms", sm.TextBox_Decoded.Text)
+                       ' The stand-in's 50 ms back, for the tests after this one.
+                       sm.RadioButton_Write.Checked = True
+                       sm.TextBox_Value.Text = "32"
+                       f.Button_Send.PerformClick()
                    End Sub)
     End Sub
 
     <Fact>
     Public Sub SetupModeRepliesThatAreNotAValue()
         OnSetupTab(Sub(f, sm)
-                       ' Button_Send hands Mid("RX error", 5, 2) on a failed exchange.
-                       sm.ReturnValues = "rr"
-                       Assert.Equal("Communication error", sm.TextBox_Decoded.Text)
-
                        ' SIG_IN_0 is a 1-byte register read in the short form.
                        Pick(sm, "47")
                        Assert.Equal("01028347C6", f.TB_MR_TX_Data.Text)
+
+                       ' Button_Send hands Mid("RX error", 5, 2) on a failed exchange; OKT's
+                       ' GenStr would throw on it.
+                       Pick(sm, "45")
+                       sm.ReturnValues = "rr"
+                       Assert.Equal("Communication error", sm.TextBox_Decoded.Text)
 
                        ' GenStr_Serial_Port_Speed turns its argument into "COM Error" on a bad length.
                        Pick(sm, "40")
