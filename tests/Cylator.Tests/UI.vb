@@ -24,7 +24,10 @@ Friend Module UI
         Return t
     End Function
 
-    ''' <summary>Runs body on the UI thread and rethrows what it threw.</summary>
+    ''' <summary>
+    ''' Runs body on the UI thread and rethrows what it threw; a body stuck (e.g. in a message box)
+    ''' fails after a minute.
+    ''' </summary>
     Public Sub Run(ByVal body As Action(Of Global.Cylator.Cylator))
         Dim failure As Exception = Nothing
         Using done As New ManualResetEventSlim
@@ -36,7 +39,7 @@ Friend Module UI
                          End Try
                          done.Set()
                      End Sub)
-            done.Wait()
+            If Not done.Wait(TimeSpan.FromMinutes(1)) Then Throw New TimeoutException("The UI thread did not finish.")
         End Using
         If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
     End Sub
