@@ -30,17 +30,16 @@ Friend Module UI
     ''' </summary>
     Public Sub Run(ByVal body As Action(Of Global.Cylator.Cylator))
         Dim failure As Exception = Nothing
-        Using done As New ManualResetEventSlim
-            Work.Add(Sub()
-                         Try
-                             body(MainForm())
-                         Catch ex As Exception
-                             failure = ex
-                         End Try
-                         done.Set()
-                     End Sub)
-            If Not done.Wait(TimeSpan.FromMinutes(1)) Then Throw New TimeoutException("The UI thread did not finish.")
-        End Using
+        Dim done As New ManualResetEventSlim
+        Work.Add(Sub()
+                     Try
+                         body(MainForm())
+                     Catch ex As Exception
+                         failure = ex
+                     End Try
+                     done.Set()
+                 End Sub)
+        If Not done.Wait(TimeSpan.FromMinutes(1)) Then Throw New TimeoutException("The UI thread did not finish.")
         If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
     End Sub
 
