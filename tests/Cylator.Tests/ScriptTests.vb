@@ -1,0 +1,33 @@
+''' <summary>Script tab job, run against the reader stand-in on COM1.</summary>
+Public Class ScriptTests
+
+    <Fact>
+    Public Sub RunStepSaveAndOpenScript()
+        UI.Run(Sub(f)
+                   f.TabControl_Main.SelectedTab = f.TabPage_Script
+                   f.TB_Script_In.Text = String.Join(vbCrLf, {"010380030585 // UID", "<DLY 50>", "// firmware next", "0102830081"})
+                   f.Button_TabPage_Script_Execute.PerformClick()
+                   Dim uid = "01080000123456789ABC26   // UID" & vbCrLf
+                   Assert.Equal(uid & "Delay" & vbCrLf & "   // firmware next" & vbCrLf & "0102020707" & vbCrLf, f.TB_Script_Out.Text)
+                   f.Button_TabPage_Script_Step.PerformClick()
+                   Assert.Equal(uid, f.TB_Script_Out.Text)
+                   f.Button_TabPage_Script_Step.PerformClick()
+                   Assert.Equal(uid & "Delay" & vbCrLf, f.TB_Script_Out.Text)
+
+                   Dim file = IO.Path.Combine(IO.Path.GetTempPath(), "cylator-" & Guid.NewGuid().ToString("N") & ".mrs")
+                   Dim script = f.TB_Script_In.Text
+                   Try
+                       WhenModal(Sub(m) Press(m, "Save", file))
+                       f.Button_TabPage_Script_Save_File.PerformClick()
+                       Assert.Equal(script, IO.File.ReadAllText(file))
+                       f.TB_Script_In.Clear()
+                       WhenModal(Sub(m) Press(m, "Open", file))
+                       f.Button_TabPage_Script_Open_File.PerformClick()
+                       Assert.Equal(script, f.TB_Script_In.Text)
+                   Finally
+                       IO.File.Delete(file)
+                   End Try
+               End Sub)
+    End Sub
+
+End Class
