@@ -24,20 +24,22 @@ Friend Module UI
         Return t
     End Function
 
-    ''' <summary>Runs body on the UI thread and rethrows what it threw.</summary>
+    ''' <summary>
+    ''' Runs body on the UI thread and rethrows what it threw; a body stuck (e.g. in a message box)
+    ''' fails after a minute.
+    ''' </summary>
     Public Sub Run(ByVal body As Action(Of Global.Cylator.Cylator))
         Dim failure As Exception = Nothing
-        Using done As New ManualResetEventSlim
-            Work.Add(Sub()
-                         Try
-                             body(MainForm())
-                         Catch ex As Exception
-                             failure = ex
-                         End Try
-                         done.Set()
-                     End Sub)
-            done.Wait()
-        End Using
+        Dim done As New ManualResetEventSlim
+        Work.Add(Sub()
+                     Try
+                         body(MainForm())
+                     Catch ex As Exception
+                         failure = ex
+                     End Try
+                     done.Set()
+                 End Sub)
+        If Not done.Wait(TimeSpan.FromMinutes(1)) Then Throw New TimeoutException("The UI thread did not finish.")
         If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
     End Sub
 
