@@ -119,9 +119,11 @@ Partial Public Class Cylator
         TextBox_ISO18_ProgStatus.Text = "OK"
 
         If RadioButton_ISO18_DM64.Checked Then
-            ' The CRC runs over the ID LSB first and comes out LSB first; shown MSB first like the ID.
-            CRC16 = Calc_HDX_CRC_16(HexToBinLH(ProgData, 64))
-            TextBox_ISO18_ProgCRC.Text = BinToHex2(Mid(CRC16, 9, 8)) & BinToHex2(Mid(CRC16, 1, 8))
+            ' The ID goes into the CRC byte by byte, each LSB first, as CheckAID converts it
+            ' (HexToBin). The CRC comes out LSB first and is shown low byte first, as the reader
+            ' sends it.
+            CRC16 = Calc_HDX_CRC_16(HexToBin(ProgData, 64))
+            TextBox_ISO18_ProgCRC.Text = BinToHex2(Mid(CRC16, 1, 8)) & BinToHex2(Mid(CRC16, 9, 8))
             Last_ISO18_Data64 = ProgData
         Else
             Last_ISO18_Data80 = ProgData
