@@ -35,6 +35,10 @@ Public Class ISO18Tests
                    Assert.True(f.TextBox_ISO18_ReadCRC.Visible)
                    f.RadioButton_ISO18_DM80.Checked = True
                    Assert.Equal("00112233445566778899", f.TextBox_ISO18_ProgData.Text)
+
+                   ' Leaves the stand-in's transponder as the other tests expect it.
+                   f.TextBox_ISO18_ProgData.Text = "3C5A0123456789ABCDEF"
+                   f.Button_ISO18_Prog.PerformClick()
                    f.RadioButton_ISO18_DM64.Checked = True
                End Sub)
     End Sub
