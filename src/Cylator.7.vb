@@ -353,8 +353,8 @@ Partial Public Class Cylator
                 Label_DSTAES_Param3.Visible = True
                 Label_DSTAES_Param3.Text = "Lock Byte (hex)"
                 TB_DSTAES_Param1.Text = "3"
-                TB_DSTAES_Param2.Text = "0"
                 TB_DSTAES_Param3.Text = "1"
+                TB_DSTAES_Param2.Text = "0"
         End Select
 
         ' Rebuilds the downlink and reader command at once so they match the new default values.
