@@ -1,0 +1,64 @@
+Imports System.Reflection
+
+''' <summary>
+''' What a user adds to the program's own steps: entering a tab, answering what it opens modally.
+''' </summary>
+Friend Module Drive
+    Private Const Hidden As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
+    Private Depth As Integer
+
+    ''' <summary>
+    ''' UI.Run for a test's steps: a message box they open unasked (a fault) is closed, not left to
+    ''' hang the run, and fails the test.
+    ''' </summary>
+    Public Sub Job(ByVal body As Action(Of Global.Cylator.Cylator))
+        UI.Run(Sub(f) Assert.Empty(Answered(Sub() body(f))))
+    End Sub
+
+    ''' <summary>Selects another tab first, so that selecting this one enters it as a click would.</summary>
+    Public Sub Enter(ByVal f As Global.Cylator.Cylator, ByVal tab As TabPage)
+        f.TabControl_Main.SelectedTab = f.TabPage_Reader_Status
+        f.TabControl_Main.SelectedTab = tab
+    End Sub
+
+    ''' <summary>
+    ''' Runs act; a timer closes every message box it opens and returns their texts, and answers the
+    ''' file dialog, if given, with path and its Open/Save button. The innermost such call answers.
+    ''' </summary>
+    Public Function Answered(ByVal act As Action, Optional ByVal dialog As FileDialog = Nothing, Optional ByVal path As String = "") As List(Of String)
+        Dim texts As New List(Of String)
+        Depth += 1
+        Dim level = Depth
+        Dim t As New Windows.Forms.Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               If level <> Depth Then Exit Sub
+                               For Each o In Application.OpenForms.Cast(Of Form)().ToList()
+                                   Dim m = o.GetType().GetField("msgbox_text", Hidden)
+                                   If m IsNot Nothing AndAlso o.Visible Then texts.Add(m.GetValue(o)) : o.Close()
+                               Next
+                               If dialog Is Nothing Then Exit Sub
+                               Dim ok As Button = Field(dialog, "openSaveButton")
+                               If ok.FindForm() IsNot Nothing AndAlso ok.FindForm().Visible Then
+                                   CType(Field(dialog, "fileNameComboBox"), ComboBox).Text = path
+                                   ok.PerformClick()
+                               End If
+                           End Sub
+        t.Start()
+        Try
+            act()
+        Finally
+            t.Dispose()
+            Depth -= 1
+        End Try
+        Return texts
+    End Function
+
+    ''' <summary>Calls a private method of the program with crafted arguments (ByRef ones come back in args).</summary>
+    Public Function Invoke(ByVal target As Object, ByVal name As String, ParamArray args() As Object) As Object
+        Return target.GetType().GetMethod(name, Hidden).Invoke(target, args)
+    End Function
+
+    Private Function Field(ByVal dialog As FileDialog, ByVal name As String) As Object
+        Return GetType(FileDialog).GetField(name, Hidden).GetValue(dialog)
+    End Function
+End Module
