@@ -61,4 +61,32 @@ Friend Module Drive
     Private Function Field(ByVal dialog As FileDialog, ByVal name As String) As Object
         Return GetType(FileDialog).GetField(name, Hidden).GetValue(dialog)
     End Function
+
+    ''' <summary>The serial monitor window the COM Port dialog owns (a private field there).</summary>
+    Function Monitor(ByVal f As Global.Cylator.Cylator) As clsComWindow
+        Return GetType(clsSerialUtil).GetField("ComWindow", Hidden).GetValue(f.SerialUtil)
+    End Function
+
+    ''' <summary>TX and RX hex of the monitor's last exchange, as "TX/RX" without spaces.</summary>
+    Function LastExchange(ByVal f As Global.Cylator.Cylator) As String
+        Dim g = Monitor(f).DGV_SerPortCom
+        Dim r = g.Rows(g.RowCount - 2)
+        Return (CStr(r.Cells(0).Value) & "/" & CStr(r.Cells(1).Value)).Replace(" ", "")
+    End Function
+
+    ''' <summary>
+    ''' Starts a timer that, once a modal window is up (a message box, a file dialog, the COM Port
+    ''' dialog), runs answer on it; it gives up after 20 s.
+    ''' </summary>
+    Sub WhenModal(ByVal answer As Action(Of Form))
+        Dim t As New Windows.Forms.Timer With {.Interval = 100}
+        Dim until = Now.AddSeconds(20)
+        AddHandler t.Tick, Sub()
+                               Dim m = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.Modal AndAlso x.Visible)
+                               If m Is Nothing And Now < until Then Return
+                               t.Stop()
+                               If m IsNot Nothing Then answer(m)
+                           End Sub
+        t.Start()
+    End Sub
 End Module

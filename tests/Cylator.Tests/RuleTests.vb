@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' The rules the jobs rest on: length and BCC, reply decoding branches, and the error paths for a
 ''' missing reply or port.
@@ -31,14 +29,13 @@ Public Class RuleTests
     <Fact>
     Public Sub LegacyStatusByteBranches()
         UI.Run(Sub(f)
-                   Dim decode = GetType(Cylator).GetMethod("Decode_RX", BindingFlags.NonPublic Or BindingFlags.Instance)
                    ' Exactly 03 is No Read, other low bits 3 are Other, bit 5 overrides the type;
                    ' bits 2, 3, 4 tick start byte, DBCC, FBCC.
                    For Each c In {("01010302", "No Read FFF", ""), ("010207AAAF", "Other TFF", "AA"),
                                   ("010306AABB14", "MPT/SAMPT Transponder TFF", "BBAA"), ("010319AABB0B", "R/W Transponder FTT", "BBAA"),
                                   ("010321020727", "SW Version follows FFF", "0702")}
                        f.TB_Tab_RX_RX.Text = c.Item1
-                       decode.Invoke(f, Nothing)
+                       Invoke(f, "Decode_RX")
                        Assert.Equal(c.Item2, f.TB_Tab_RX_Statustext.Text & " " & Left(f.CheckBox_Tab_RX_Startbyte.Checked.ToString, 1) &
                                     Left(f.CheckBox_Tab_RX_DBCC_OK.Checked.ToString, 1) & Left(f.CheckBox_Tab_RX_FBCC_OK.Checked.ToString, 1))
                        Assert.Equal(c.Item3, f.TB_Tab_RX_Data_reversed.Text)
@@ -108,8 +105,7 @@ Public Class RuleTests
                    f.SerialUtil.PortName = "COM9"
                    Try
                        f.TB_Reader_RX.Clear()
-                       WhenModal(Sub(m) Press(m, "OK"))
-                       f.Button_Reader_Send.PerformClick()
+                       Assert.Single(Answered(Sub() f.Button_Reader_Send.PerformClick()))
                        Assert.Equal("RX error" & vbCrLf, f.TB_Reader_RX.Text)
                    Finally
                        f.SerialUtil.PortName = "COM1"

@@ -17,12 +17,10 @@ Public Class ScriptTests
                    Dim file = IO.Path.Combine(IO.Path.GetTempPath(), "cylator-" & Guid.NewGuid().ToString("N") & ".mrs")
                    Dim script = f.TB_Script_In.Text
                    Try
-                       WhenModal(Sub(m) Press(m, "Save", file))
-                       f.Button_TabPage_Script_Save_File.PerformClick()
+                       Assert.Empty(Answered(Sub() f.Button_TabPage_Script_Save_File.PerformClick(), f.SaveFileDialog1, file))
                        Assert.Equal(script, IO.File.ReadAllText(file))
                        f.TB_Script_In.Clear()
-                       WhenModal(Sub(m) Press(m, "Open", file))
-                       f.Button_TabPage_Script_Open_File.PerformClick()
+                       Assert.Empty(Answered(Sub() f.Button_TabPage_Script_Open_File.PerformClick(), f.OpenFileDialog1, file))
                        Assert.Equal(script, f.TB_Script_In.Text)
                    Finally
                        IO.File.Delete(file)
