@@ -39,8 +39,14 @@ Friend Module Drive
                                If dialog Is Nothing Then Exit Sub
                                Dim ok As Button = Field(dialog, "openSaveButton")
                                If ok.FindForm() IsNot Nothing AndAlso ok.FindForm().Visible Then
+                                   ' The folder first, as a user goes there: Mono starts in its last
+                                   ' folder, which may be gone. The file is then chosen after this
+                                   ' tick, so that a box it opens is closed here too.
+                                   Dim view = Field(dialog, "mwfFileView")
+                                   view.GetType().GetMethod("ChangeDirectory", {GetType(Object), GetType(String)}).Invoke(view, {Nothing, IO.Path.GetDirectoryName(path)})
                                    CType(Field(dialog, "fileNameComboBox"), ComboBox).Text = path
-                                   ok.PerformClick()
+                                   dialog = Nothing
+                                   ok.BeginInvoke(New Action(AddressOf ok.PerformClick))
                                End If
                            End Sub
         t.Start()
