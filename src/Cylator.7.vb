@@ -317,8 +317,8 @@ Partial Public Class Cylator
                 TB_DSTAES_Param2.MaxLength = 2
                 Label_DSTAES_Param2.Visible = True
                 Label_DSTAES_Param2.Text = "Page Number (decimal)"
-                TB_DSTAES_Param1.Text = "3"
                 TB_DSTAES_Param2.Text = "0"
+                TB_DSTAES_Param1.Text = "3"
 
             Case General_Program
                 TB_DSTAES_CRC.Visible = True
@@ -334,9 +334,9 @@ Partial Public Class Cylator
                 TB_DSTAES_Param3.Visible = True
                 Label_DSTAES_Param3.Visible = True
                 Label_DSTAES_Param3.Text = "Data (hex)"
-                TB_DSTAES_Param1.Text = "3"
                 TB_DSTAES_Param2.Text = "0"
                 TB_DSTAES_Param3.Text = "0000000000000000"
+                TB_DSTAES_Param1.Text = "3"
 
             Case General_Lock
                 TB_DSTAES_CRC.Visible = True
@@ -352,9 +352,9 @@ Partial Public Class Cylator
                 TB_DSTAES_Param3.Visible = True
                 Label_DSTAES_Param3.Visible = True
                 Label_DSTAES_Param3.Text = "Lock Byte (hex)"
-                TB_DSTAES_Param1.Text = "3"
                 TB_DSTAES_Param3.Text = "1"
                 TB_DSTAES_Param2.Text = "0"
+                TB_DSTAES_Param1.Text = "3"
         End Select
 
         ' Rebuilds the downlink and reader command at once so they match the new default values.

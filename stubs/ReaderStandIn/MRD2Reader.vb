@@ -168,7 +168,8 @@ Public Class MRD2Reader
         End If
         Dim up = If(dl.Length = 0, Id, DstAes(dl))
         If up Is Nothing Then Return {&H20, 0}                  ' no transponder answered
-        ReDim Preserve up(p(i) - 1)
+        ' NRX FF (no count given) takes the uplink as it is; no count pads past one frame's 255 bytes.
+        If p(i) <> &HFF Then ReDim Preserve up(Math.Min(p(i), 253) - 1)
         Return Cat({0, &H80}, up)
     End Function
 

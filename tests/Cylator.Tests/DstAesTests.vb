@@ -126,6 +126,18 @@ Public Class DstAesTests
                 f.TB_DSTAES_Param3.Text = "7"
                 Assert.Equal("B200074A63", f.TB_DSTAES_Transponder_Data.Text)
 
+                ' A new command sets page and data / lock byte before bank 3: bank-7 values are not checked against it.
+                Dim bank7 = Sub()
+                                Reset(f)
+                                f.CB_DSTAES_Command.SelectedItem = "General Program"
+                                f.TB_DSTAES_Param1.Text = "7" : f.TB_DSTAES_Param2.Text = "20" : f.TB_DSTAES_Param3.Text = "CAFE0042"
+                            End Sub
+                bank7()
+                Assert.Empty(Answered(Sub() f.CB_DSTAES_Command.SelectedItem = "General Lock"))
+                Assert.Equal({"3", "0", "1"}, {f.TB_DSTAES_Param1.Text, f.TB_DSTAES_Param2.Text, f.TB_DSTAES_Param3.Text})
+                bank7()
+                Assert.Empty(Answered(Sub() f.CB_DSTAES_Command.SelectedItem = "General Read"))
+
                 ' Memory grid bytes: at most two hex digits; one digit is padded.
                 Dim cell = f.DataGridView_DSTAES_Bank3.Rows(0).Cells(1)
                 f.DSTAES_Memory.Validate_Write_Data_Bank3(0, 1, "123")
