@@ -249,7 +249,10 @@ Partial Public Class Cylator
         End Select
 
         If CheckBox_Get_Lowbit_Frequency.Checked Then
-            TextBox_Low_Bit_Frequency.Text = Get_Lowbit_Frequency()
+            ' Get_Lowbit_Frequency writes its error text into the box itself and returns 0.
+            TextBox_Low_Bit_Frequency.Text = ""
+            Dim Lowbit_Frequency As Long = Get_Lowbit_Frequency()
+            If TextBox_Low_Bit_Frequency.Text = "" Then TextBox_Low_Bit_Frequency.Text = Lowbit_Frequency
         Else
             TextBox_Low_Bit_Frequency.Text = ""
         End If

@@ -59,7 +59,12 @@ Partial Public Class Cylator
 
         ' tx_frame holds 101 bytes (indices 0 to 100), which bounds the command length.
         For n = 0 To (Len(input) - 2) Step 2
-            tx_frame((n \ 2)) = CLng("&H" & Mid$(input, n + 1, 2))
+            Try
+                tx_frame((n \ 2)) = CLng("&H" & Mid$(input, n + 1, 2))
+            Catch ex As Exception
+                MessageBox.Show("Syntax Error at character: " + CStr(n + 1))
+                Exit Sub
+            End Try
         Next n
 
         ' In simulation the frame goes to the simulator form and no serial I/O takes place.

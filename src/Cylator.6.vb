@@ -212,34 +212,34 @@ Partial Public Class Cylator
 
         XMLd.Load(OpenFileDialog1.FileName)
 
-        ' SelectSingleNode returns Nothing for a missing element, and then InnerText throws. Every
-        ' element read below must therefore be present in the file.
-        ReaderStatus = XMLd.SelectSingleNode("/MRD2_Status/Firmware_Version").InnerText
+        ' SelectSingleNode returns Nothing for a missing element, and ?. passes Nothing on, which
+        ' the GenStr routines show as "Length Error".
+        ReaderStatus = XMLd.SelectSingleNode("/MRD2_Status/Firmware_Version")?.InnerText
         Call Reader_Status.GenStr_Firmware_Version(ReaderStatus, RTS)
         TabPage__Reader_Config.Text = RTS + vbCrLf
-        ReaderStatus = XMLd.SelectSingleNode("/MRD2_Status/Protocol_Version").InnerText
+        ReaderStatus = XMLd.SelectSingleNode("/MRD2_Status/Protocol_Version")?.InnerText
         Call Reader_Status.GenStr_Protocol_Version(ReaderStatus, RTS)
         TabPage__Reader_Config.Text += RTS + vbCrLf
-        ReaderStatus = XMLd.SelectSingleNode("/MRD2_Status/Hardware_Type").InnerText
+        ReaderStatus = XMLd.SelectSingleNode("/MRD2_Status/Hardware_Type")?.InnerText
         Call Reader_Status.GenStr_HW_Type(ReaderStatus, RTS)
         TabPage__Reader_Config.Text += RTS + vbCrLf
-        ReaderStatus = XMLd.SelectSingleNode("/MRD2_Status/Build_Date_Time").InnerText
+        ReaderStatus = XMLd.SelectSingleNode("/MRD2_Status/Build_Date_Time")?.InnerText
         Call Reader_Status.GenStr_Build_DateTime(ReaderStatus, RTS)
         TabPage__Reader_Config.Text += RTS + vbCrLf
 
         ' The blank lines group related settings in the displayed text.
         TabPage__Reader_Config.Text += vbCrLf
-        ReaderStatus = XMLd.SelectSingleNode("/MRD2_Status/Serial_Number").InnerText
+        ReaderStatus = XMLd.SelectSingleNode("/MRD2_Status/Serial_Number")?.InnerText
         Call Reader_Status.GenStr_Serialnumber(ReaderStatus, RTS)
         TabPage__Reader_Config.Text += RTS + vbCrLf
 
         TabPage__Reader_Config.Text += vbCrLf
-        ReaderStatus = XMLd.SelectSingleNode("/MRD2_Status/Serial_Port_Speed").InnerText
+        ReaderStatus = XMLd.SelectSingleNode("/MRD2_Status/Serial_Port_Speed")?.InnerText
         Call Reader_Status.GenStr_Serial_Port_Speed(ReaderStatus, RTS)
         TabPage__Reader_Config.Text += RTS + vbCrLf
 
         TabPage__Reader_Config.Text += vbCrLf
-        ReaderStatus = XMLd.SelectSingleNode("/MRD2_Status/STAT_Pin_Mode").InnerText
+        ReaderStatus = XMLd.SelectSingleNode("/MRD2_Status/STAT_Pin_Mode")?.InnerText
         Call Reader_Status.GenStr_STAT_Signal_Mode(ReaderStatus, RTS)
         TabPage__Reader_Config.Text += RTS + vbCrLf
 
@@ -247,74 +247,74 @@ Partial Public Class Cylator
         ' InnerText of the parent joins the child texts in document order. The 4-character fields
         ' written separately therefore come back as the one string GenStr expects. This holds only
         ' while the write order matches.
-        ReaderStatus = XMLd.SelectSingleNode("/MRD2_Status/PWM_Timing").InnerText
+        ReaderStatus = XMLd.SelectSingleNode("/MRD2_Status/PWM_Timing")?.InnerText
         Call Reader_Status.GenStr_PWM_Timing(ReaderStatus, RTS)
         TabPage__Reader_Config.Text += RTS + vbCrLf
 
-        ReaderStatus = XMLd.SelectSingleNode("/MRD2_Status/PWM_RW_Timing").InnerText
+        ReaderStatus = XMLd.SelectSingleNode("/MRD2_Status/PWM_RW_Timing")?.InnerText
         Call Reader_Status.GenStr_PWM_RW_Timing(ReaderStatus, RTS)
         TabPage__Reader_Config.Text += RTS + vbCrLf
 
-        ReaderStatus = XMLd.SelectSingleNode("/MRD2_Status/PPM_Timing").InnerText
+        ReaderStatus = XMLd.SelectSingleNode("/MRD2_Status/PPM_Timing")?.InnerText
         Call Reader_Status.GenStr_PPM_Timing(ReaderStatus, RTS)
         TabPage__Reader_Config.Text += RTS + vbCrLf
 
-        ReaderStatus = XMLd.SelectSingleNode("/MRD2_Status/BLC_HDXplus_Timing").InnerText
+        ReaderStatus = XMLd.SelectSingleNode("/MRD2_Status/BLC_HDXplus_Timing")?.InnerText
         Call Reader_Status.GenStr_BLC_HDXplus_Timing(ReaderStatus, RTS)
         TabPage__Reader_Config.Text += RTS + vbCrLf
 
-        ReaderStatus = XMLd.SelectSingleNode("/MRD2_Status/BLC_Auto_Timing").InnerText
+        ReaderStatus = XMLd.SelectSingleNode("/MRD2_Status/BLC_Auto_Timing")?.InnerText
         Call Reader_Status.GenStr_BLC_Auto_Timing(ReaderStatus, RTS)
         TabPage__Reader_Config.Text += RTS + vbCrLf
 
         TabPage__Reader_Config.Text += vbCrLf
-        ReaderStatus = XMLd.SelectSingleNode("/MRD2_Status/Duration_Power_Burst_1").InnerText
+        ReaderStatus = XMLd.SelectSingleNode("/MRD2_Status/Duration_Power_Burst_1")?.InnerText
         Call Reader_Status.GenStr_Duration_Powerburst1(ReaderStatus, RTS)
         TabPage__Reader_Config.Text += RTS + vbCrLf
 
-        ReaderStatus = XMLd.SelectSingleNode("/MRD2_Status/Duration_Power_Burst_2").InnerText
+        ReaderStatus = XMLd.SelectSingleNode("/MRD2_Status/Duration_Power_Burst_2")?.InnerText
         Call Reader_Status.GenStr_Duration_Powerburst2(ReaderStatus, RTS)
         TabPage__Reader_Config.Text += RTS + vbCrLf
 
         TabPage__Reader_Config.Text += vbCrLf
-        ReaderStatus = XMLd.SelectSingleNode("/MRD2_Status/Downlink_CRC_HDXplus").InnerText
+        ReaderStatus = XMLd.SelectSingleNode("/MRD2_Status/Downlink_CRC_HDXplus")?.InnerText
         Call Reader_Status.GenStr_Downlink_CRC_HDXplus(ReaderStatus, RTS)
         TabPage__Reader_Config.Text += RTS + vbCrLf
-        ReaderStatus = XMLd.SelectSingleNode("/MRD2_Status/Uplink_CRC_HDXplus").InnerText
+        ReaderStatus = XMLd.SelectSingleNode("/MRD2_Status/Uplink_CRC_HDXplus")?.InnerText
         Call Reader_Status.GenStr_Uplink_CRC_HDXplus(ReaderStatus, RTS)
         TabPage__Reader_Config.Text += RTS + vbCrLf
 
         TabPage__Reader_Config.Text += vbCrLf
-        ReaderStatus = XMLd.SelectSingleNode("/MRD2_Status/Check_RW_DataCRC").InnerText
+        ReaderStatus = XMLd.SelectSingleNode("/MRD2_Status/Check_RW_DataCRC")?.InnerText
         Call Reader_Status.GenStr_Check_RW_DataCRC_ECM(ReaderStatus, RTS)
         TabPage__Reader_Config.Text += RTS + vbCrLf
-        ReaderStatus = XMLd.SelectSingleNode("/MRD2_Status/Check_MPT_DataBCC").InnerText
+        ReaderStatus = XMLd.SelectSingleNode("/MRD2_Status/Check_MPT_DataBCC")?.InnerText
         Call Reader_Status.GenStr_Check_MPT_DataBCC_ECM(ReaderStatus, RTS)
         TabPage__Reader_Config.Text += RTS + vbCrLf
 
         TabPage__Reader_Config.Text += vbCrLf
-        ReaderStatus = XMLd.SelectSingleNode("/MRD2_Status/Status_SIG_IN0").InnerText
+        ReaderStatus = XMLd.SelectSingleNode("/MRD2_Status/Status_SIG_IN0")?.InnerText
         Call Reader_Status.GenStr_Status_SIG_IN0(ReaderStatus, RTS)
         TabPage__Reader_Config.Text += RTS + vbCrLf
-        ReaderStatus = XMLd.SelectSingleNode("/MRD2_Status/Status_SIG_IN1").InnerText
+        ReaderStatus = XMLd.SelectSingleNode("/MRD2_Status/Status_SIG_IN1")?.InnerText
         Call Reader_Status.GenStr_Status_SIG_IN1(ReaderStatus, RTS)
         TabPage__Reader_Config.Text += RTS + vbCrLf
 
         TabPage__Reader_Config.Text += vbCrLf
-        ReaderStatus = XMLd.SelectSingleNode("/MRD2_Status/Status_SIG_OUT0").InnerText
+        ReaderStatus = XMLd.SelectSingleNode("/MRD2_Status/Status_SIG_OUT0")?.InnerText
         Call Reader_Status.GenStr_Status_SIG_OUT0(ReaderStatus, RTS)
         TabPage__Reader_Config.Text += RTS + vbCrLf
-        ReaderStatus = XMLd.SelectSingleNode("/MRD2_Status/Status_SIG_OUT1").InnerText
+        ReaderStatus = XMLd.SelectSingleNode("/MRD2_Status/Status_SIG_OUT1")?.InnerText
         Call Reader_Status.GenStr_Status_SIG_OUT1(ReaderStatus, RTS)
         TabPage__Reader_Config.Text += RTS + vbCrLf
 
         TabPage__Reader_Config.Text += vbCrLf
-        ReaderStatus = XMLd.SelectSingleNode("/MRD2_Status/Demodulation_Threshold").InnerText
+        ReaderStatus = XMLd.SelectSingleNode("/MRD2_Status/Demodulation_Threshold")?.InnerText
         Call Reader_Status.GenStr_Demodulation_Threshold(ReaderStatus, RTS)
         TabPage__Reader_Config.Text += RTS + vbCrLf
 
         TabPage__Reader_Config.Text += vbCrLf
-        ReaderStatus = XMLd.SelectSingleNode("/MRD2_Status/External_RFM").InnerText
+        ReaderStatus = XMLd.SelectSingleNode("/MRD2_Status/External_RFM")?.InnerText
         Call Reader_Status.GenStr_External_RFM(ReaderStatus, RTS)
         TabPage__Reader_Config.Text += RTS + vbCrLf
 
@@ -401,9 +401,9 @@ Partial Public Class Cylator
             Key = Mid(line, 2, 3)
             If Key = "DLY" Then
                 ' ExtractNumbers joins every digit in the line, so "<DLY 500>" sleeps 500 ms. A
-                ' digit in the key also counts: "<DLY1 200>" gives 1200. The line needs at least
-                ' one digit for CInt to get a number.
-                value1 = CInt(ExtractNumbers(line))
+                ' digit in the key also counts: "<DLY1 200>" gives 1200. A line without a digit
+                ' gives no delay.
+                value1 = Val(ExtractNumbers(line))
                 ' The sleep runs on the UI thread, so the window does not respond during the
                 ' delay.
                 Thread.Sleep(value1)
@@ -421,12 +421,13 @@ Partial Public Class Cylator
                         ' Each pair of hex characters becomes one byte, so "0A1B" sends 0x0A, 0x1B
                         ' with Datalen_TX = 2. The loop stops at Len - 2, so an odd trailing
                         ' character is ignored. Spaces or other non-hex characters inside the line
-                        ' make the conversion fail.
+                        ' make the conversion fail, and then the line sends nothing.
                         Data_TX(i / 2) = CLng("&H" + Mid(line, i + 1, 2))
                         Datalen_TX = i / 2 + 1
                     Catch ex As Exception
                         MessageBox.Show("Syntax Error at line: " + CStr(Script_Active_Line + 1))
-                        Exit For
+                        Script_Active = False
+                        Exit Sub
                     End Try
                 Next
 

@@ -380,6 +380,7 @@ Partial Public Class Cylator
             'Send command
             If SerialUtil.Send_Receive_Bin_COM(CommandBytes, 30, 500, ResponseBytes) = False Then
                 TB_MR_RX_Data.Text = "RX error"
+                ClsECM_Response_Display_short2.ResponseString = ""
             Else
                 If ResponseBytes(0) = &H1 Then
                     ResponseString = ""
@@ -417,7 +418,7 @@ Partial Public Class Cylator
         Dim DSTAES_PB2_Used As Boolean = False
 
 
-        If CB_DSTAES_Command.Text IsNot "-- select command --" Then
+        If CB_DSTAES_Command.Text <> "-- select command --" Then
             TB_DSTAES_Param1.BackColor = SystemColors.Window
             TB_DSTAES_Param2.BackColor = SystemColors.Window
             TB_DSTAES_Param3.BackColor = SystemColors.Window

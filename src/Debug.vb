@@ -29,17 +29,19 @@ Public Class Debug
         FileDialog.Filter = "Files (*.csv)|*.csv|All Files (*.*)|*.*"
         If FileDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
             TextBox1.Text = System.IO.Path.GetFileName(FileDialog.FileName)
+        Else
+            Exit Sub
         End If
 
         ' READ FROM CSV IF THE FILES EXISTS
         If System.IO.File.Exists(FileDialog.FileName) Then
             FileOpen(ResponseFile, FileDialog.FileName, OpenMode.Input)
+            TextBox_ReaderSim_FileContent.Text = ""
             ' Reads at most MaxData (100) entries, so Count stays 0 to 99 and fits SimData.
             Do While (Not EOF(ResponseFile)) And (Count < MaxData)
                 Dim TmpDataLine As String = LineInput(ResponseFile)
                 With TextBox_ReaderSim_FileContent
-                    ' The display is never cleared, so a second file appends here while SimData is
-                    ' refilled from index 0.
+                    ' The display was cleared above, so it shows this file only, as SimData holds it.
                     .Text &= TmpDataLine & vbCrLf
                 End With
                 TextBox_ReaderSim_FileContent.Select(TextBox_ReaderSim_FileContent.Text.Length, 0)
@@ -47,9 +49,10 @@ Public Class Debug
                 ' Lines of two characters or fewer are still shown but store no entry.
                 If Len(TmpDataLine) <= 2 Then Continue Do
                 TmpStr = TmpDataLine.Split(","c)
+                If TmpStr.Length < 3 Then Continue Do
 
-                ' Each stored line needs at least three comma fields; the first two lose their
-                ' first two characters, e.g. "AB1234" becomes "1234".
+                ' Each stored line needs at least three comma fields, a shorter one stores no
+                ' entry; the first two lose their first two characters, e.g. "AB1234" becomes "1234".
                 SimData(Count).DataToReader = Mid(TmpStr(0), 3, Len(TmpStr(0)))
                 SimData(Count).DataFromReader = Mid(TmpStr(1), 3, Len(TmpStr(1)))
                 SimData(Count).Comment = TmpStr(2)

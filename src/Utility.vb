@@ -905,7 +905,7 @@ Module Utility
         Dim RegI(7) As String
         Dim Gx As String
 
-        Gx = "011110000"
+        Gx = Protocol_Bin
 
         For LoopCount As Integer = 0 To 7
             RegI(LoopCount) = "1"

@@ -103,7 +103,7 @@ Public Class clsBSP_Protocol
         Dim ChecksumChar As String
         Dim LengthDec, CommandByteDec1, CommandByteDec2, CommandByteDec3, BCCinDec As Byte
         Dim ByteCount As Integer
-        ' Construct complete command in pReaderCommand, which should be zero length to start
+        ' Construct complete command in pReaderCommand, which starts again from the start byte
         LengthDec = 4   'initialise the length for the standard 4 bytes CMDbyte1,2&3, #RBytes
         CommandByteDec1 = 0
         CommandByteDec2 = 0
@@ -120,7 +120,7 @@ Public Class clsBSP_Protocol
         ' The length excludes the start byte, the length byte and the BCC. With PB1 only, 4 + 2 =
         ' 6 gives "06". Adding data "A1B2" makes it 6 + 2 + 1 = 9.
         pLength = Hex(LengthDec).PadLeft(2, "0")
-        pReaderCommand = pReaderCommand & pStartbyte
+        pReaderCommand = pStartbyte
         pReaderCommand = pReaderCommand & pLength
         CommandByteDec1 = 128           'start with CMDbyte1 with bit 7 set
         ' With PB1 only, 128 Or 8 = 136 gives "88".
@@ -146,14 +146,14 @@ Public Class clsBSP_Protocol
             pReaderCommand = pReaderCommand & pPowerBurst2
         End If
         ' #TXBITS
-        pReaderCommand = pReaderCommand & Hex(Len(pDataBytes) * 4).PadLeft(2, "0") 'number of bits
+        If pData_used Then pReaderCommand = pReaderCommand & Hex(Len(pDataBytes) * 4).PadLeft(2, "0") 'number of bits
         ' Data bytes
-        pReaderCommand = pReaderCommand & pDataBytes
+        If pData_used Then pReaderCommand = pReaderCommand & pDataBytes
         ' #Number of bytes expected in response
         pReaderCommand = pReaderCommand & Hex(pExpected_RX_Bytes).PadLeft(2, "0")
         ' Calculate checksum
         ChecksumChar = 0
-        For ByteCount = 1 To Len(pReaderCommand) Step 1            'start at 1 to exclude initial $01
+        For ByteCount = 1 To Len(pReaderCommand) \ 2 - 1 Step 1            'start at 1 to exclude initial $01
             ChecksumChar = ChecksumChar Xor Utility.HexToByte(Mid(pReaderCommand, ByteCount * 2 + 1, 2))
         Next
         pReaderCommand = pReaderCommand & Mid(Utility.DecToHex(ChecksumChar), 3, 2)

@@ -107,8 +107,8 @@ Public Class clsBit_Sequence_BSP
                           pProtocolDataBytes.tonHighMSB & _
                           pProtocolDataBytes.DataLenght
 
-        ' Only Data(0) to Data(17) are appended.
-        For i = 0 To 17
+        ' Data(0) to Data(21) are appended; the unused ones are "".
+        For i = 0 To 21
             pProtocolString = pProtocolString & pProtocolDataBytes.Data(i)
         Next
 
@@ -182,7 +182,7 @@ Public Class clsBit_Sequence_BSP
         pProtocolDataBytes.DataLenght = ""
         pProtocolDataBytes.BCC = ""
 
-        For i = 0 To 20
+        For i = 0 To 21
             pProtocolDataBytes.Data(i) = ""
         Next
 
@@ -213,13 +213,13 @@ Public Class clsBit_Sequence_BSP
 
             Textbox_Power_Burst_1_Timing.Enabled = True
 
-            If IsNumeric(Textbox_Power_Burst_1_Timing.Text) Then
+            If IsNumeric(Textbox_Power_Burst_1_Timing.Text) AndAlso CDbl(Textbox_Power_Burst_1_Timing.Text) >= 0 Then
 
                 If CUInt(Textbox_Power_Burst_1_Timing.Text) < 65536 Then
 
                     ' The 16-bit burst time is split into two bytes, high byte first: 50 gives
                     ' "00" then "32", 300 gives "01" then "2C". Values of 65536 or more are sent
-                    ' as "FF FF", non-numeric text as "??".
+                    ' as "FF FF", non-numeric or negative text as "??".
                     Power_Burst_Pause_Timing_LB = CUInt(Textbox_Power_Burst_1_Timing.Text) And &HFF
                     ' The mask leaves a multiple of 256, so the division is exact.
                     Power_Burst_Pause_Timing_HB = (CUInt(Textbox_Power_Burst_1_Timing.Text) And &HFF00) / 256
@@ -249,7 +249,7 @@ Public Class clsBit_Sequence_BSP
 
             Textbox_Power_Burst_2_Timing.Enabled = True
 
-            If IsNumeric(Textbox_Power_Burst_2_Timing.Text) Then
+            If IsNumeric(Textbox_Power_Burst_2_Timing.Text) AndAlso CDbl(Textbox_Power_Burst_2_Timing.Text) >= 0 Then
 
                 If CInt(Textbox_Power_Burst_2_Timing.Text) < 65536 Then
 
@@ -288,6 +288,8 @@ Public Class clsBit_Sequence_BSP
 
             If Len(TextBox_Data_TX_Bits.Text) = 0 Then
                 pProtocolDataBytes.Data(0) = "00"
+            ElseIf Not IsNumeric(TextBox_Data_TX_Bits.Text) Then
+                pProtocolDataBytes.Data(0) = "??"
             Else
                 ' Data(0) is the TX bit count, converted from decimal: "36" becomes "24".
                 pProtocolDataBytes.Data(0) = Hex(CLng(TextBox_Data_TX_Bits.Text)).PadLeft(2, "0")
@@ -298,6 +300,8 @@ Public Class clsBit_Sequence_BSP
                 pProtocolDataBytes.Data(1) = Mid(TextBox_Data_Data.Text, 1, 1).PadLeft(2, "0")
                 If Len(TextBox_Expected_RX_Bytes.Text) = 0 Then
                     pProtocolDataBytes.Data(2) = "00"
+                ElseIf Not IsNumeric(TextBox_Expected_RX_Bytes.Text) Then
+                    pProtocolDataBytes.Data(2) = "??"
                 Else
                     pProtocolDataBytes.Data(2) = Hex(TextBox_Expected_RX_Bytes.Text).PadLeft(2, "0")
                 End If
@@ -320,6 +324,8 @@ Public Class clsBit_Sequence_BSP
                 ' decimal: "13" becomes "0D".
                 If Len(TextBox_Expected_RX_Bytes.Text) = 0 Then
                     pProtocolDataBytes.Data(j) = "00"
+                ElseIf Not IsNumeric(TextBox_Expected_RX_Bytes.Text) Then
+                    pProtocolDataBytes.Data(j) = "??"
                 Else
                     pProtocolDataBytes.Data(j) = Hex(TextBox_Expected_RX_Bytes.Text).PadLeft(2, "0")
                 End If
@@ -333,6 +339,8 @@ Public Class clsBit_Sequence_BSP
             ' empty.
             If Len(TextBox_Expected_RX_Bytes.Text) = 0 Then
                 pProtocolDataBytes.Data(0) = "FF"
+            ElseIf Not IsNumeric(TextBox_Expected_RX_Bytes.Text) Then
+                pProtocolDataBytes.Data(0) = "??"
             Else
                 pProtocolDataBytes.Data(0) = Hex(TextBox_Expected_RX_Bytes.Text).PadLeft(2, "0")
             End If

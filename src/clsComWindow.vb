@@ -192,7 +192,7 @@ Public Class clsComWindow
                 Else
                     ' Length byte must equal total bytes minus 3. For example, "0102800100" is 5
                     ' bytes, so it expects 02.
-                    If CInt("&h" + Mid(TX_Cadena, 3, 2)) <> (Len(TX_Cadena) / 2) - 3 Then
+                    If HexToByte(Mid(TX_Cadena, 3, 2)) <> (Len(TX_Cadena) / 2) - 3 Then
                         DGV_TX.ToolTipText = "Length Byte does not match command length."
                     End If
                 End If

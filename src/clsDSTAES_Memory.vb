@@ -545,6 +545,7 @@ Public Class clsDSTAES_Memory
                 ' Column 10 is Program Enable.
                 If MemInfoTable_Bank3.Rows(Row).Item(10) = True Then
                     Attempt = True
+                    BytesError = False
 
                     ' ========= Check if there are no error before sending to reader =========
 
@@ -699,6 +700,7 @@ Public Class clsDSTAES_Memory
                 ' Column 7 is Program Enable.
                 If MemInfoTable_Bank7.Rows(Row).Item(7) = True Then
                     Attempt = True
+                    BytesError = False
 
                     ' ========= Check if there are no error before sending to reader =========
 

@@ -174,7 +174,7 @@ Public Class clsECM_Response_Display
         ' The first three bytes after the status bytes hold the frequency value.
         DispData1(CLng("&h" & Mid$(TextBox_RX_from_Reader.Text, 9, 6)), "Low Bit Frequency")
         ' Len - 16 leaves out the fourteen leading characters and the two BCC characters.
-        DispData2(Mid$(TextBox_RX_from_Reader.Text, 15, Len(TextBox_RX_from_Reader.Text) - 16), "Raw Data (LSB...MSB)")
+        DispData2(Mid$(TextBox_RX_from_Reader.Text, 15, Math.Max(Len(TextBox_RX_from_Reader.Text) - 16, 0)), "Raw Data (LSB...MSB)")
     End Sub
     Private Sub DecodeRO()
         Select Case pDeviceCommand
@@ -308,8 +308,9 @@ Public Class clsECM_Response_Display
         ' True.
         If Status2 >= &H80 Then
             pRawDataResponse = True
+            pLowBitFreqResponse = False
             Status2Description("Raw Data Response")
-            If Status2 >= &H10 Then
+            If Status2 And &H10 Then
                 pLowBitFreqResponse = True
                 Status2Description("Low Bit Freq. + Raw Data Response")
             End If

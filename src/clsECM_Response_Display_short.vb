@@ -197,7 +197,7 @@ Public Class clsECM_Response_Display_short
         ' The first 3 bytes after the status are the frequency in Hz, shown in decimal. The raw
         ' data starts after them, so 8 + 6 + 2 = 16 characters are excluded.
         DispData1(CStr(CLng("&h" & Mid(TextBox_RX_from_Reader.Text, 9, 6))), "Hz Low Bit Frequency")
-        DispData2(Mid(TextBox_RX_from_Reader.Text, 15, Len(TextBox_RX_from_Reader.Text) - 16), "Raw Data (LSB...MSB)")
+        DispData2(Mid(TextBox_RX_from_Reader.Text, 15, Math.Max(Len(TextBox_RX_from_Reader.Text) - 16, 0)), "Raw Data (LSB...MSB)")
     End Sub
     Private Sub DecodeRO()
         Select Case pDeviceCommand

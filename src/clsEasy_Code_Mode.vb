@@ -1112,7 +1112,7 @@ Public Class clsEasy_Code_Mode
 
             Case Read_Multi_Block
                 If SelectedDevice = HDXplus_Transponder Then
-                    CmdData = CmdData & Hex(TextBox_Param1.Text).PadLeft(2, "0")
+                    CmdData = CmdData & Hex(tmpVar1).PadLeft(2, "0")
                 End If
 
             Case Selective_Read_Multi_Block

@@ -230,9 +230,9 @@ Public Class clsLegacy_Cylator_LMP
             ' Bit 3. Each timing box is enabled only while its option is checked.
             bytTemp = bytTemp + 8
             Textbox_TX_CommandMode_Power_Burst_1_Timing.Enabled = True
-            If IsNumeric(Textbox_TX_CommandMode_Power_Burst_1_Timing.Text) Then
-                ' Values of 256 or more are clamped to "FF". Non-numeric text is sent as the "??"
-                ' marker. Example: "50" gives "32".
+            If UInteger.TryParse(Textbox_TX_CommandMode_Power_Burst_1_Timing.Text, Nothing) Then
+                ' Values of 256 or more are clamped to "FF". Text that is no whole number is sent as
+                ' the "??" marker. Example: "50" gives "32".
                 If CDbl(Textbox_TX_CommandMode_Power_Burst_1_Timing.Text) < 256 Then
                     pProtocolDataBytes.PowerBurst1 = Convert.ToString(Convert.ToByte(Textbox_TX_CommandMode_Power_Burst_1_Timing.Text), 16).PadLeft(2, "0"c).ToUpper
                 Else
@@ -250,7 +250,7 @@ Public Class clsLegacy_Cylator_LMP
             ' Bit 4. The same clamping and "??" rule apply.
             bytTemp = bytTemp + 16
             Textbox_TX_CommandMode_Power_Power_Pause_Duration_Timing.Enabled = True
-            If IsNumeric(Textbox_TX_CommandMode_Power_Power_Pause_Duration_Timing.Text) Then
+            If UInteger.TryParse(Textbox_TX_CommandMode_Power_Power_Pause_Duration_Timing.Text, Nothing) Then
                 If CDbl(Textbox_TX_CommandMode_Power_Power_Pause_Duration_Timing.Text) < 256 Then
                     pProtocolDataBytes.PowerPause = Convert.ToString(Convert.ToByte(Textbox_TX_CommandMode_Power_Power_Pause_Duration_Timing.Text), 16).PadLeft(2, "0"c).ToUpper
                 Else
@@ -268,7 +268,7 @@ Public Class clsLegacy_Cylator_LMP
             ' Bit 5. The same clamping and "??" rule apply.
             bytTemp = bytTemp + 32
             Textbox_TX_CommandMode_Power_Power_Burst_2_Timing.Enabled = True
-            If IsNumeric(Textbox_TX_CommandMode_Power_Power_Burst_2_Timing.Text) Then
+            If UInteger.TryParse(Textbox_TX_CommandMode_Power_Power_Burst_2_Timing.Text, Nothing) Then
                 If CDbl(Textbox_TX_CommandMode_Power_Power_Burst_2_Timing.Text) < 256 Then
                     pProtocolDataBytes.PowerBurst2 = Convert.ToString(Convert.ToByte(Textbox_TX_CommandMode_Power_Power_Burst_2_Timing.Text), 16).PadLeft(2, "0"c).ToUpper
                 Else
@@ -359,9 +359,9 @@ Public Class clsLegacy_Cylator_LMP
     Private Sub Special_Write_Timing_Data()
         Dim strTemp0, strTemp1, strTemp2, strTemp3 As String
 
-        If IsNumeric(Textbox_TX_CommandMode_Power_toffLow_Timing.Text) Then
+        If UInteger.TryParse(Textbox_TX_CommandMode_Power_toffLow_Timing.Text, Nothing) Then
             ' Accepted range is 28 to 2044. Out-of-range values give "<>" in both bytes and
-            ' non-numeric text gives "??". Example: 1700 gives "06A4", so LSB "A4" and MSB "06".
+            ' text that is no whole number gives "??". Example: 1700 gives "06A4", so LSB "A4" and MSB "06".
             If CDbl(Textbox_TX_CommandMode_Power_toffLow_Timing.Text) >= 28 And CDbl(Textbox_TX_CommandMode_Power_toffLow_Timing.Text) <= 2044 Then
                 strTemp0 = Convert.ToString(Convert.ToUInt16(Textbox_TX_CommandMode_Power_toffLow_Timing.Text), 16).PadLeft(4, "0"c).ToUpper
                 ' The LSB is sent before the MSB, as ordered in BuildProtocolString.
@@ -376,7 +376,7 @@ Public Class clsLegacy_Cylator_LMP
             pProtocolDataBytes.toffLowMSB = "??"
         End If
 
-        If IsNumeric(Textbox_TX_CommandMode_Power_tonLow_Timing.Text) Then
+        If UInteger.TryParse(Textbox_TX_CommandMode_Power_tonLow_Timing.Text, Nothing) Then
             If CDbl(Textbox_TX_CommandMode_Power_tonLow_Timing.Text) >= 28 And CDbl(Textbox_TX_CommandMode_Power_tonLow_Timing.Text) <= 2044 Then
                 strTemp1 = Convert.ToString(Convert.ToUInt16(Textbox_TX_CommandMode_Power_tonLow_Timing.Text), 16).PadLeft(4, "0"c).ToUpper
                 pProtocolDataBytes.tonLowLSB = Mid(strTemp1, 3, 2)
@@ -390,7 +390,7 @@ Public Class clsLegacy_Cylator_LMP
             pProtocolDataBytes.tonLowMSB = "??"
         End If
 
-        If IsNumeric(Textbox_TX_CommandMode_Power_toffHigh_Timing.Text) Then
+        If UInteger.TryParse(Textbox_TX_CommandMode_Power_toffHigh_Timing.Text, Nothing) Then
             If CDbl(Textbox_TX_CommandMode_Power_toffHigh_Timing.Text) >= 28 And CDbl(Textbox_TX_CommandMode_Power_toffHigh_Timing.Text) <= 2044 Then
                 strTemp2 = Convert.ToString(Convert.ToUInt16(Textbox_TX_CommandMode_Power_toffHigh_Timing.Text), 16).PadLeft(4, "0"c).ToUpper
                 pProtocolDataBytes.toffHighLSB = Mid(strTemp2, 3, 2)
@@ -404,7 +404,7 @@ Public Class clsLegacy_Cylator_LMP
             pProtocolDataBytes.toffHighMSB = "??"
         End If
 
-        If IsNumeric(Textbox_TX_CommandMode_Power_tonHigh_Timing.Text) Then
+        If UInteger.TryParse(Textbox_TX_CommandMode_Power_tonHigh_Timing.Text, Nothing) Then
             If CDbl(Textbox_TX_CommandMode_Power_tonHigh_Timing.Text) >= 28 And CDbl(Textbox_TX_CommandMode_Power_tonHigh_Timing.Text) <= 2044 Then
                 strTemp3 = Convert.ToString(Convert.ToUInt16(Textbox_TX_CommandMode_Power_tonHigh_Timing.Text), 16).PadLeft(4, "0"c).ToUpper
                 pProtocolDataBytes.tonHighLSB = Mid(strTemp3, 3, 2)

@@ -154,9 +154,9 @@ Public Class clsSerialUtil
         Else
             MsgBox("No valid COM Port selected!")                                    'kein gültiger Comport ausgewählt
         End If
-        ' Paths that leave through Exit Function return False. Every other path returns True,
-        ' including the ones that show an error box.
-        Return True
+        ' Paths that leave through Exit Function, and a port that is invalid or does not open,
+        ' return False.
+        Return Port_OK
     End Function
 
     ''' <summary>
@@ -487,7 +487,8 @@ Public Class clsSerialUtil
                 MsgBox(ex.Message)
             End Try
 
-            Return True
+            ' False also when the port did not open.
+            Return Port_OK
         Else
             MsgBox("No valid COM Port selected!")                    'kein gültiger Comport ausgewählt
             Return False
@@ -526,7 +527,7 @@ Public Class clsSerialUtil
             End If
             PortName = strPort
 
-            My.Computer.Registry.CurrentUser.CreateSubKey("Software\Cylator_MRD2")
+            My.Computer.Registry.CurrentUser.CreateSubKey("Software\Cylator_MRD2").Close()
             ' Saves the chosen name, not the description, under HKEY_CURRENT_USER.
             My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Cylator_MRD2", "Port", PortName)
         End If

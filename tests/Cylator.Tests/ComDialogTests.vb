@@ -19,6 +19,11 @@ Public Class ComDialogTests
                    f.TB_Reader_Command.Text = "0102830081"      ' firmware version
                    f.Button_Reader_Send.PerformClick()
                    Assert.Equal("0102830081/0102020707", LastExchange(f))
+                   ' A TX cell too short for a length byte gets the length tooltip, not an exception.
+                   Monitor(f).Disp_TX_Data("01", Color.DarkBlue)
+                   Dim cell = Monitor(f).DGV_SerPortCom(0, Monitor(f).DGV_SerPortCom.RowCount - 2)
+                   Assert.Equal("01", cell.FormattedValue.ToString().Trim())
+                   Assert.Equal("Length Byte does not match command length.", cell.ToolTipText)
                End Sub)
     End Sub
 

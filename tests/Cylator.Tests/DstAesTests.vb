@@ -46,6 +46,16 @@ Public Class DstAesTests
                 Assert.Equal({"1122334455667788", "B3", "Programming not successful - Page is locked"},
                              {f.TB_DSTAES_ReadData.Text, f.TB_DSTAES_ReadAddress.Text, f.TB_DSTAES_ReadStatusDescription.Text})
                 Assert.Equal(Color.Tomato, f.TB_DSTAES_ReadStatusDescription.BackColor)
+
+                ' A send that fails (no port) shows no uplink of the command before.
+                clsSerialUtil.Port.Close()
+                f.SerialUtil.PortName = "COM9"
+                Try
+                    Assert.Single(Answered(Sub() Send(f, "General Read", "5")))
+                    Assert.Equal({"", "", ""}, {f.TB_DSTAES_Transponder_Uplink.Text, f.TB_DSTAES_ReadData.Text, f.TB_DSTAES_ReadStatusDescription.Text})
+                Finally
+                    f.SerialUtil.PortName = "COM1"
+                End Try
             End Sub)
     End Sub
 
@@ -79,10 +89,13 @@ Public Class DstAesTests
                 Next
                 g.CurrentCell = g(0, 0)
                 For Each r As DataRow In b7.Rows
-                    r(7) = (r Is b7.Rows(9)) : r(8) = (r Is b7.Rows(9))
+                    r(7) = (r Is b7.Rows(8) Or r Is b7.Rows(9)) : r(8) = (r Is b7.Rows(9))
                 Next
-                f.Button_DSTAES_Memory_Write_Bank7.PerformClick()
-                Assert.Equal("Successful Program", b7.Rows(9)(6))
+                ' Page 8, enabled too, holds a bad byte: only that page is refused.
+                f.DSTAES_Memory.Validate_Write_Data_Bank7(8, 1, "G1")
+                Assert.Equal({"Data Error exists, cannot write!"}, Answered(Sub() f.Button_DSTAES_Memory_Write_Bank7.PerformClick()))
+                Assert.Equal({"", "Successful Program"}, {b7.Rows(8)(6), b7.Rows(9)(6)})
+                f.DSTAES_Memory.Validate_Write_Data_Bank7(8, 1, "00")
                 f.Button_DSTAES_Memory_Read_Bank7.PerformClick()
                 Assert.Equal("C0 FF EE 01 TI Configuration Successful Read", bytes(b7, 9, 6))
 

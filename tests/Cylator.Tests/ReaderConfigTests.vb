@@ -85,6 +85,12 @@ Public Class ReaderConfigTests
                         shown = shown.Remove(at, shown.IndexOf(vbCrLf & vbCrLf, at) + 4 - at)
                     Next
                     Assert.Equal(shown, f.TabPage__Reader_Config.Text)
+
+                    ' A file without one of the elements shows a length error in its place.
+                    doc.DocumentElement.RemoveChild(doc.SelectSingleNode("/MRD2_Status/Hardware_Type"))
+                    doc.Save(path)
+                    Assert.Empty(Answered(Sub() f.Button_Read_Reader_Status_from_XML.PerformClick(), f.OpenFileDialog1, path))
+                    Assert.Equal(shown.Replace("Hardware_Type:           " & T & "V2.1", "Length Error"), f.TabPage__Reader_Config.Text)
                 End Sub)
         Finally
             IO.File.Delete(path)

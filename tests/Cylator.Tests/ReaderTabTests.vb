@@ -14,6 +14,10 @@ Public Class ReaderTabTests
                    Assert.Equal("01080000123456789ABC26" & vbCrLf, f.TB_Reader_RX.Text)
                    f.Button_Reader_Clear.PerformClick()
                    Assert.Equal("", f.TB_Reader_RX.Text)
+                   ' A typo that is no hex is reported, and no frame is sent.
+                   f.TB_Reader_Command.Text = "0100ZZ0305"
+                   Assert.Equal({"Syntax Error at character: 5"}, Answered(Sub() f.Button_Reader_Send.PerformClick()))
+                   Assert.Equal("", f.TB_Reader_RX.Text)
                End Sub)
     End Sub
 

@@ -6,6 +6,7 @@ Public Class ScriptTests
         UI.Run(Sub(f)
                    f.TabControl_Main.SelectedTab = f.TabPage_Script
                    f.TB_Script_In.Text = String.Join(vbCrLf, {"010380030585 // UID", "<DLY 50>", "// firmware next", "0102830081"})
+                   Dim script = f.TB_Script_In.Text
                    f.Button_TabPage_Script_Execute.PerformClick()
                    Dim uid = "01080000123456789ABC26   // UID" & vbCrLf
                    Assert.Equal(uid & "Delay" & vbCrLf & "   // firmware next" & vbCrLf & "0102020707" & vbCrLf, f.TB_Script_Out.Text)
@@ -13,9 +14,13 @@ Public Class ScriptTests
                    Assert.Equal(uid, f.TB_Script_Out.Text)
                    f.Button_TabPage_Script_Step.PerformClick()
                    Assert.Equal(uid & "Delay" & vbCrLf, f.TB_Script_Out.Text)
+                   ' A line that is no hex is reported, and nothing of it is sent.
+                   f.TB_Script_In.Text = "01ZZ"
+                   Assert.Equal({"Syntax Error at line: 1"}, Answered(Sub() f.Button_TabPage_Script_Execute.PerformClick()))
+                   Assert.Equal("", f.TB_Script_Out.Text)
+                   f.TB_Script_In.Text = script
 
                    Dim file = IO.Path.Combine(IO.Path.GetTempPath(), "cylator-" & Guid.NewGuid().ToString("N") & ".mrs")
-                   Dim script = f.TB_Script_In.Text
                    Try
                        Assert.Empty(Answered(Sub() f.Button_TabPage_Script_Save_File.PerformClick(), f.SaveFileDialog1, file))
                        Assert.Equal(script, IO.File.ReadAllText(file))

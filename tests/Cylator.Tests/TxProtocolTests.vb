@@ -35,6 +35,23 @@ Public Class TxProtocolTests
                        fbcc.Checked = False
                    End Try
                    Assert.Equal("0102083238", f.TB_MR_TX_Data.Text)
+
+                   ' Timing text that is no whole number is marked in the frame, not converted.
+                   Dim lmp = f.Legacy_Cylator_LMP1
+                   For Each t In {"-1", "1.5"}
+                       lmp.Textbox_TX_CommandMode_Power_Burst_1_Timing.Text = t
+                       Assert.Equal("010208??0A", f.TB_MR_TX_Data.Text)
+                   Next
+                   lmp.Textbox_TX_CommandMode_Power_Burst_1_Timing.Text = "50"
+                   Dim toff = lmp.Textbox_TX_CommandMode_Power_toffLow_Timing.Text
+                   lmp.CheckBox_TX_CommandMode_CMD1_Cmd1_Expansion.Checked = True
+                   lmp.CheckBox_TX_CommandMode_CMD2_Special_Write_Timing.Checked = True
+                   lmp.Textbox_TX_CommandMode_Power_toffLow_Timing.Text = "100.5"
+                   Assert.Equal("010B880132????A406E803E80312", f.TB_MR_TX_Data.Text)
+                   lmp.Textbox_TX_CommandMode_Power_toffLow_Timing.Text = toff
+                   lmp.CheckBox_TX_CommandMode_CMD2_Special_Write_Timing.Checked = False
+                   lmp.CheckBox_TX_CommandMode_CMD1_Cmd1_Expansion.Checked = False
+                   Assert.Equal("0102083238", f.TB_MR_TX_Data.Text)
                End Sub)
     End Sub
 
@@ -54,8 +71,28 @@ Public Class TxProtocolTests
                        Dim d = Display(f)
                        Assert.Equal({"Raw Data", "Raw Data Response", "3C5A0123456789ABCDEF0000"},
                                     {d.TextBox_SelectionStatus.Text, d.TextBox_Status2_Description.Text, d.TextBox_Data1.Text})
+
+                       ' A negative burst and letters for the bit or byte counts are marked in the frame.
+                       b.CheckBox_CMD1_Power_Burst_2.Checked = True
+                       For Each burst In {b.Textbox_Power_Burst_1_Timing, b.Textbox_Power_Burst_2_Timing}
+                           burst.Text = "-1"
+                       Next
+                       b.TextBox_Expected_RX_Bytes.Text = "x"
+                       Assert.Equal("0108A88200??????????22", f.TB_MR_TX_Data.Text)
+                       b.CheckBox_CMD1_Power_Burst_2.Checked = False
+                       b.Textbox_Power_Burst_1_Timing.Text = "50"
+                       b.Textbox_Power_Burst_2_Timing.Text = "20"
+                       b.CheckBox_CMD1_Data.Checked = True
+                       b.TextBox_Data_TX_Bits.Text = "x"
+                       Assert.Equal("0107C882000032????7F", f.TB_MR_TX_Data.Text)
+                       ' 36 data digits: all 18 bytes and the RX count go out.
+                       b.TextBox_Data_TX_Bits.Text = "144"
+                       b.TextBox_Data_Data.Text = "00112233445566778899AABBCCDDEEFF0011"
+                       b.TextBox_Expected_RX_Bytes.Text = "12"
+                       Assert.Equal("0119C882000032901100FFEEDDCCBBAA998877665544332211000CEC", f.TB_MR_TX_Data.Text)
                    Finally
                        b.CheckBox_CMD2_Wireless_Sync.Checked = False
+                       b.CheckBox_CMD1_Data.Checked = False
                        b.TextBox_Expected_RX_Bytes.Text = "13"
                        TxTab(f, 0)
                    End Try
@@ -77,6 +114,10 @@ Public Class TxProtocolTests
                                     {d.TextBox_Status1.Text, d.TextBox_Status2.Text, d.TextBox_Status2_Description.Text,
                                      d.TextBox_Data1.Text, d.Help_Data1.Text, d.TextBox_SelectionStatus.Text})
                        Assert.Equal(Drawing.Color.LightGreen, d.TextBox_RX_from_Reader.BackColor)
+                       ' An emptied first-block box is read as block 0.
+                       f.Easy_Code_Mode1.ComboBox_Command.SelectedItem = "Read Multi Block"
+                       f.Easy_Code_Mode1.TextBox_Param1.Text = ""
+                       Assert.Equal("01048003030084", f.TB_MR_TX_Data.Text)
                    Finally
                        TxTab(f, 0)
                    End Try
