@@ -195,8 +195,14 @@ Partial Public Class Cylator
         '-----------  Create transmission buffer ---------------------------------------
         For i = 0 To Len(TB_MR_TX_Data.Text) - 2 Step 2
             ' Each pair of hex digits becomes one byte. A trailing odd digit is skipped because
-            ' the loop stops at Len - 2. i is always even, so i / 2 is exact.
-            Databytes(i / 2) = CLng("&H" & Mid(TB_MR_TX_Data.Text, i + 1, 2))
+            ' the loop stops at Len - 2. i is always even, so i / 2 is exact. A field marked "??" or
+            ' "<>" is reported, and nothing is sent.
+            Try
+                Databytes(i / 2) = CLng("&H" & Mid(TB_MR_TX_Data.Text, i + 1, 2))
+            Catch ex As Exception
+                MessageBox.Show("Syntax Error at character: " + CStr(i + 1))
+                Exit Sub
+            End Try
         Next i
 
         ' With the reader simulator on, the serial port is not used and no start-byte check is

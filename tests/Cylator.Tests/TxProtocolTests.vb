@@ -42,6 +42,7 @@ Public Class TxProtocolTests
                        lmp.Textbox_TX_CommandMode_Power_Burst_1_Timing.Text = t
                        Assert.Equal("010208??0A", f.TB_MR_TX_Data.Text)
                    Next
+                   Assert.Equal({"Syntax Error at character: 7"}, Answered(Sub() f.Button_Send.PerformClick()))
                    lmp.Textbox_TX_CommandMode_Power_Burst_1_Timing.Text = "50"
                    Dim toff = lmp.Textbox_TX_CommandMode_Power_toffLow_Timing.Text
                    lmp.CheckBox_TX_CommandMode_CMD1_Cmd1_Expansion.Checked = True
