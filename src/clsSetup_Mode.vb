@@ -42,7 +42,7 @@ Public Class clsSetup_Mode
 
     ''' <summary>
     ''' The reply between the length byte and the BCC, as hex. Setup replies carry no status byte.
-    ''' A write is acknowledged with 01 (Cylator.8.vb, DSTAES_Setup_SOF_Pattern); a read is decoded
+    ''' A write is acknowledged with 01 (Cylator.DstAesMemoryEsr.vb, DSTAES_Setup_SOF_Pattern); a read is decoded
     ''' for the selected register.
     ''' </summary>
     Public WriteOnly Property ReturnValues() As String

@@ -1,5 +1,0 @@
-Partial Public Class Cylator
-    Inherits System.Windows.Forms.Form
-
-
-End Class
