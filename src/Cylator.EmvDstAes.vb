@@ -177,18 +177,14 @@ Partial Public Class Cylator
         TB_Tab_RX_RX.Text = TB_MR_RX_Data.Text
         'Fill and decode protocol tabs
         Select Case SelectedProtocol
-            Case ProtocolType.EMV_ECM
-                'ECM1
+            Case ProtocolType.LegacyMR
                 Decode_RX()
-            Case ProtocolType.DCM_ASY
-                'DCM1
+            Case ProtocolType.BitSequence
                 ClsECM_Response_Display_short1.ResponseString = TB_MR_RX_Data.Text
-            Case ProtocolType.SYM_DST
-                'GTO
+            Case ProtocolType.EasyCodeMode
                 ClsECM_Response_Display_short1.RequestString = TB_MR_TX_Data.Text
                 ClsECM_Response_Display_short1.ResponseString = TB_MR_RX_Data.Text
-            Case ProtocolType.PSA
-                'Setupmode
+            Case ProtocolType.SetupMode
                 Setup_Mode1.ReturnValues = Mid(TB_MR_RX_Data.Text, 5, Len(TB_MR_RX_Data.Text) - 6)
         End Select
 
@@ -225,18 +221,14 @@ Partial Public Class Cylator
         TB_Tab_RX_RX.Text = TB_MR_RX_Data.Text
         'Fill and decode protocol tabs
         Select Case SelectedProtocol
-            Case ProtocolType.EMV_ECM
-                'ECM1
+            Case ProtocolType.LegacyMR
                 Decode_RX()
-            Case ProtocolType.DCM_ASY
-                'DCM1
+            Case ProtocolType.BitSequence
                 ClsECM_Response_Display_short1.ResponseString = TB_MR_RX_Data.Text
-            Case ProtocolType.SYM_DST
-                'GTO
+            Case ProtocolType.EasyCodeMode
                 ClsECM_Response_Display_short1.RequestString = TB_MR_TX_Data.Text
                 ClsECM_Response_Display_short1.ResponseString = TB_MR_RX_Data.Text
-            Case ProtocolType.PSA
-                'Setupmode
+            Case ProtocolType.SetupMode
                 Setup_Mode1.ReturnValues = Mid(TB_MR_RX_Data.Text, 5, Len(TB_MR_RX_Data.Text) - 6)
         End Select
     End Sub
