@@ -584,8 +584,8 @@ Module Utility
             RegI(12) = RegI(13)
             RegI(13) = RegI(14)
             RegI(14) = RegI(15)
-            RegI(15) = sAnd(Mid(StrIn, Len(StrIn) - loop1 + 1, 1), RegI(0))
-            Temp = sAnd(Temp, RegI(15))
+            RegI(15) = sXor(Mid(StrIn, Len(StrIn) - loop1 + 1, 1), RegI(0))
+            Temp = sXor(Temp, RegI(15))
             RegSh = RegI(4)
             RegI(4) = RegI(5)
             RegI(5) = RegI(6)
@@ -594,7 +594,7 @@ Module Utility
             RegI(8) = RegI(9)
             RegI(9) = RegI(10)
             RegI(10) = Temp
-            Temp = sAnd(RegSh, RegI(15))
+            Temp = sXor(RegSh, RegI(15))
             RegI(0) = RegI(1)
             RegI(1) = RegI(2)
             RegI(2) = RegI(3)
@@ -652,8 +652,8 @@ Module Utility
             RegI(12) = RegI(13)
             RegI(13) = RegI(14)
             RegI(14) = RegI(15)
-            RegI(15) = sAnd(Mid(StrIn, Len(StrIn) - loop1 + 1, 1), RegI(0))
-            Temp = sAnd(Temp, RegI(15))
+            RegI(15) = sXor(Mid(StrIn, Len(StrIn) - loop1 + 1, 1), RegI(0))
+            Temp = sXor(Temp, RegI(15))
             RegSh = RegI(4)
             RegI(4) = RegI(5)
             RegI(5) = RegI(6)
@@ -662,7 +662,7 @@ Module Utility
             RegI(8) = RegI(9)
             RegI(9) = RegI(10)
             RegI(10) = Temp
-            Temp = sAnd(RegSh, RegI(15))
+            Temp = sXor(RegSh, RegI(15))
             RegI(0) = RegI(1)
             RegI(1) = RegI(2)
             RegI(2) = RegI(3)
@@ -740,8 +740,8 @@ Module Utility
             RegI(12) = RegI(13)
             RegI(13) = RegI(14)
             RegI(14) = RegI(15)
-            RegI(15) = sAnd(Mid(MainStr, Len(MainStr) - loop1 + 1, 1), RegI(0))
-            Temp = sAnd(Temp, RegI(15))
+            RegI(15) = sXor(Mid(MainStr, Len(MainStr) - loop1 + 1, 1), RegI(0))
+            Temp = sXor(Temp, RegI(15))
             RegSh = RegI(4)
             RegI(4) = RegI(5)
             RegI(5) = RegI(6)
@@ -750,7 +750,7 @@ Module Utility
             RegI(8) = RegI(9)
             RegI(9) = RegI(10)
             RegI(10) = Temp
-            Temp = sAnd(RegSh, RegI(15))
+            Temp = sXor(RegSh, RegI(15))
             RegI(0) = RegI(1)
             RegI(1) = RegI(2)
             RegI(2) = RegI(3)
@@ -901,11 +901,7 @@ Module Utility
         Dim loop1 As Integer
         Dim StrIn As String
         Dim Temp As String
-        Dim Result As Integer
         Dim RegI(7) As String
-        Dim Gx As String
-
-        Gx = Protocol_Bin
 
         For LoopCount As Integer = 0 To 7
             RegI(LoopCount) = "1"
@@ -913,23 +909,23 @@ Module Utility
 
         'Reverse
         StrIn = ""
-        For LoopCount As Integer = 0 To Len(Gx) - 1
-            StrIn = StrIn & Mid(Gx, Abs(LoopCount - (Len(Gx) - 1)) + 1, 1)
+        For LoopCount As Integer = 0 To Len(Protocol_Bin) - 1
+            StrIn = StrIn & Mid(Protocol_Bin, Abs(LoopCount - (Len(Protocol_Bin) - 1)) + 1, 1)
         Next
 
-        ' The bits fed are those of Gx, first character first. Each step shifts toward RegI(7),
-        ' and the feedback (bit XOR RegI(7)) enters bits 0, 2, 3 and 4. That is x^8+x^4+x^3+x^2+1
-        ' (0x1D), starting from 0xFF.
-        For loop1 = 1 To Len(Gx)
-            Temp = sAnd(Mid(StrIn, Len(StrIn) - loop1 + 1, 1), RegI(7))
+        ' The bits fed are those of Protocol_Bin, first character first. Each step shifts toward
+        ' RegI(7), and the feedback (bit XOR RegI(7)) enters bits 0, 2, 3 and 4. That is
+        ' x^8+x^4+x^3+x^2+1 (0x1D), starting from 0xFF.
+        For loop1 = 1 To Len(Protocol_Bin)
+            Temp = sXor(Mid(StrIn, Len(StrIn) - loop1 + 1, 1), RegI(7))
             ' Assignments run from high to low, so each bit reads its lower neighbour before that
             ' neighbour is updated.
             RegI(7) = RegI(6)
             RegI(6) = RegI(5)
             RegI(5) = RegI(4)
-            RegI(4) = sAnd(Temp, RegI(3))
-            RegI(3) = sAnd(Temp, RegI(2))
-            RegI(2) = sAnd(Temp, RegI(1))
+            RegI(4) = sXor(Temp, RegI(3))
+            RegI(3) = sXor(Temp, RegI(2))
+            RegI(2) = sXor(Temp, RegI(1))
             RegI(1) = RegI(0)
             RegI(0) = Temp
         Next
@@ -943,19 +939,17 @@ Module Utility
             Ind = Ind + Ind
         Next
 
-        Result = Value
-
         ' Hex gives uppercase digits, and padding keeps two characters, so 5 becomes "05".
-        Return Hex(Result).PadLeft(2, "0")
+        Return Hex(Value).PadLeft(2, "0")
 
     End Function
 
-    Public Function sAnd(ByVal s1 As String, ByVal s2 As String) As String
+    Public Function sXor(ByVal s1 As String, ByVal s2 As String) As String
         'XOR function
         If (s1 = "1") Xor (s2 = "1") Then
-            sAnd = "1"
+            sXor = "1"
         Else
-            sAnd = "0"
+            sXor = "0"
         End If
     End Function
 
