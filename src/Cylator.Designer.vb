@@ -106,7 +106,7 @@ Partial Class Cylator
         Me.Label7 = New System.Windows.Forms.Label
         Me.Button_Write_Reader_Status_to_XML = New System.Windows.Forms.Button
         Me.Button_Get_Reader_Status = New System.Windows.Forms.Button
-        Me.TabPage__Reader_Config = New System.Windows.Forms.TextBox
+        Me.TB_Reader_Config = New System.Windows.Forms.TextBox
         Me.TabPage1_EMV = New System.Windows.Forms.TabPage
         Me.Label17 = New System.Windows.Forms.Label
         Me.ComboBox_EMV_SelectCommand = New System.Windows.Forms.ComboBox
@@ -1163,7 +1163,7 @@ Partial Class Cylator
         '
         Me.TabPage_Reader_Status.Controls.Add(Me.GroupBox4)
         Me.TabPage_Reader_Status.Controls.Add(Me.GroupBox3)
-        Me.TabPage_Reader_Status.Controls.Add(Me.TabPage__Reader_Config)
+        Me.TabPage_Reader_Status.Controls.Add(Me.TB_Reader_Config)
         Me.TabPage_Reader_Status.Location = New System.Drawing.Point(4, 22)
         Me.TabPage_Reader_Status.Name = "TabPage_Reader_Status"
         Me.TabPage_Reader_Status.Padding = New System.Windows.Forms.Padding(3)
@@ -1269,15 +1269,15 @@ Partial Class Cylator
         Me.Button_Get_Reader_Status.Text = "Get"
         Me.Button_Get_Reader_Status.UseVisualStyleBackColor = True
         '
-        'TabPage__Reader_Config
+        'TB_Reader_Config
         '
-        Me.TabPage__Reader_Config.Font = New System.Drawing.Font("Courier New", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.TabPage__Reader_Config.Location = New System.Drawing.Point(26, 16)
-        Me.TabPage__Reader_Config.Multiline = True
-        Me.TabPage__Reader_Config.Name = "TabPage__Reader_Config"
-        Me.TabPage__Reader_Config.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
-        Me.TabPage__Reader_Config.Size = New System.Drawing.Size(731, 617)
-        Me.TabPage__Reader_Config.TabIndex = 1
+        Me.TB_Reader_Config.Font = New System.Drawing.Font("Courier New", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.TB_Reader_Config.Location = New System.Drawing.Point(26, 16)
+        Me.TB_Reader_Config.Multiline = True
+        Me.TB_Reader_Config.Name = "TB_Reader_Config"
+        Me.TB_Reader_Config.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
+        Me.TB_Reader_Config.Size = New System.Drawing.Size(731, 617)
+        Me.TB_Reader_Config.TabIndex = 1
         '
         'TabPage1_EMV
         '

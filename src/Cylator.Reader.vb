@@ -169,7 +169,7 @@ Partial Public Class Cylator
         Dim TempString As String = ""
         Dim Version As String = ""
 
-        TabPage__Reader_Config.Clear()
+        TB_Reader_Config.Clear()
         Application.DoEvents()
 
         ' Version is reused as the reply buffer for every item, and only the firmware query is
@@ -178,143 +178,143 @@ Partial Public Class Cylator
         Get_Firmware_Version(Version)
 
         If Version = "----" Or Version = "COM Error" Then
-            TabPage__Reader_Config.Text = TabPage__Reader_Config.Text & "Reader Communication Error" & vbCrLf
+            TB_Reader_Config.Text = TB_Reader_Config.Text & "Reader Communication Error" & vbCrLf
         Else
             GenStr_Firmware_Version(Version, TempString)
             ' This line assigns rather than appends, so it starts the text.
-            TabPage__Reader_Config.Text = TempString & vbCrLf
+            TB_Reader_Config.Text = TempString & vbCrLf
 
             Get_Protocol_Version(Version)
             GenStr_Protocol_Version(Version, TempString)
-            TabPage__Reader_Config.Text = TabPage__Reader_Config.Text & TempString & vbCrLf
+            TB_Reader_Config.Text = TB_Reader_Config.Text & TempString & vbCrLf
 
             Get_HW_Type(Version)
             GenStr_HW_Type(Version, TempString)
-            TabPage__Reader_Config.Text = TabPage__Reader_Config.Text & TempString & vbCrLf
+            TB_Reader_Config.Text = TB_Reader_Config.Text & TempString & vbCrLf
 
             Get_Build_DateTime(Version)
             GenStr_Build_DateTime(Version, TempString)
-            TabPage__Reader_Config.Text = TabPage__Reader_Config.Text & TempString & vbCrLf
+            TB_Reader_Config.Text = TB_Reader_Config.Text & TempString & vbCrLf
 
-            TabPage__Reader_Config.Text = TabPage__Reader_Config.Text & vbCrLf
+            TB_Reader_Config.Text = TB_Reader_Config.Text & vbCrLf
 
             Get_Serialnumber(Version)
             GenStr_Serialnumber(Version, TempString)
-            TabPage__Reader_Config.Text = TabPage__Reader_Config.Text & TempString & vbCrLf
+            TB_Reader_Config.Text = TB_Reader_Config.Text & TempString & vbCrLf
 
-            TabPage__Reader_Config.Text = TabPage__Reader_Config.Text & vbCrLf
+            TB_Reader_Config.Text = TB_Reader_Config.Text & vbCrLf
 
             Get_Serial_Port_Speed(Version)
             GenStr_Serial_Port_Speed(Version, TempString)
-            TabPage__Reader_Config.Text = TabPage__Reader_Config.Text & TempString & vbCrLf
+            TB_Reader_Config.Text = TB_Reader_Config.Text & TempString & vbCrLf
 
-            TabPage__Reader_Config.Text = TabPage__Reader_Config.Text & vbCrLf
+            TB_Reader_Config.Text = TB_Reader_Config.Text & vbCrLf
 
             Get_OKT_Signal_Timing(Version)
             GenStr_OKT_Signal_Timing(Version, TempString)
-            TabPage__Reader_Config.Text = TabPage__Reader_Config.Text & TempString & vbCrLf
+            TB_Reader_Config.Text = TB_Reader_Config.Text & TempString & vbCrLf
 
-            TabPage__Reader_Config.Text = TabPage__Reader_Config.Text & vbCrLf
+            TB_Reader_Config.Text = TB_Reader_Config.Text & vbCrLf
 
             Get_STAT_Signal_Mode(Version)
             GenStr_STAT_Signal_Mode(Version, TempString)
-            TabPage__Reader_Config.Text = TabPage__Reader_Config.Text & TempString & vbCrLf
+            TB_Reader_Config.Text = TB_Reader_Config.Text & TempString & vbCrLf
 
-            TabPage__Reader_Config.Text = TabPage__Reader_Config.Text & vbCrLf
+            TB_Reader_Config.Text = TB_Reader_Config.Text & vbCrLf
 
             Get_PWM_Timing(Version)
             GenStr_PWM_Timing(Version, TempString)
-            TabPage__Reader_Config.Text = TabPage__Reader_Config.Text & TempString & vbCrLf
+            TB_Reader_Config.Text = TB_Reader_Config.Text & TempString & vbCrLf
 
             Get_PWM_RW_Timing(Version)
             GenStr_PWM_RW_Timing(Version, TempString)
-            TabPage__Reader_Config.Text = TabPage__Reader_Config.Text & TempString & vbCrLf
+            TB_Reader_Config.Text = TB_Reader_Config.Text & TempString & vbCrLf
 
             Get_PPM_Timing(Version)
             GenStr_PPM_Timing(Version, TempString)
-            TabPage__Reader_Config.Text = TabPage__Reader_Config.Text & TempString & vbCrLf
+            TB_Reader_Config.Text = TB_Reader_Config.Text & TempString & vbCrLf
 
             Get_BLC_HDXplus_Timing(Version)
             GenStr_BLC_HDXplus_Timing(Version, TempString)
-            TabPage__Reader_Config.Text = TabPage__Reader_Config.Text & TempString & vbCrLf
+            TB_Reader_Config.Text = TB_Reader_Config.Text & TempString & vbCrLf
 
             Get_BLC_Auto_Timing(Version)
             GenStr_BLC_Auto_Timing(Version, TempString)
-            TabPage__Reader_Config.Text = TabPage__Reader_Config.Text & TempString & vbCrLf
+            TB_Reader_Config.Text = TB_Reader_Config.Text & TempString & vbCrLf
 
-            TabPage__Reader_Config.Text = TabPage__Reader_Config.Text & vbCrLf
+            TB_Reader_Config.Text = TB_Reader_Config.Text & vbCrLf
 
             Get_Duration_Powerburst1(Version)
             GenStr_Duration_Powerburst1(Version, TempString)
-            TabPage__Reader_Config.Text = TabPage__Reader_Config.Text & TempString & vbCrLf
+            TB_Reader_Config.Text = TB_Reader_Config.Text & TempString & vbCrLf
 
             Get_Duration_Powerburst2(Version)
             GenStr_Duration_Powerburst2(Version, TempString)
-            TabPage__Reader_Config.Text = TabPage__Reader_Config.Text & TempString & vbCrLf
+            TB_Reader_Config.Text = TB_Reader_Config.Text & TempString & vbCrLf
 
-            TabPage__Reader_Config.Text = TabPage__Reader_Config.Text & vbCrLf
+            TB_Reader_Config.Text = TB_Reader_Config.Text & vbCrLf
 
             Get_Downlink_CRC_HDXplus(Version)
             GenStr_Downlink_CRC_HDXplus(Version, TempString)
-            TabPage__Reader_Config.Text = TabPage__Reader_Config.Text & TempString & vbCrLf
+            TB_Reader_Config.Text = TB_Reader_Config.Text & TempString & vbCrLf
 
             Get_Uplink_CRC_HDXplus(Version)
             GenStr_Uplink_CRC_HDXplus(Version, TempString)
-            TabPage__Reader_Config.Text = TabPage__Reader_Config.Text & TempString & vbCrLf
+            TB_Reader_Config.Text = TB_Reader_Config.Text & TempString & vbCrLf
 
-            TabPage__Reader_Config.Text = TabPage__Reader_Config.Text & vbCrLf
+            TB_Reader_Config.Text = TB_Reader_Config.Text & vbCrLf
 
             Get_Check_RW_DataCRC_ECM(Version)
             GenStr_Check_RW_DataCRC_ECM(Version, TempString)
-            TabPage__Reader_Config.Text = TabPage__Reader_Config.Text & TempString & vbCrLf
+            TB_Reader_Config.Text = TB_Reader_Config.Text & TempString & vbCrLf
 
             Get_Check_MPT_DataBCC_ECM(Version)
             GenStr_Check_MPT_DataBCC_ECM(Version, TempString)
-            TabPage__Reader_Config.Text = TabPage__Reader_Config.Text & TempString & vbCrLf
+            TB_Reader_Config.Text = TB_Reader_Config.Text & TempString & vbCrLf
 
-            TabPage__Reader_Config.Text = TabPage__Reader_Config.Text & vbCrLf
+            TB_Reader_Config.Text = TB_Reader_Config.Text & vbCrLf
 
             Get_BLC_Auto_SOF_Pattern(Version)
             GenStr_BLC_Auto_SOF_Pattern(Version, TempString)
-            TabPage__Reader_Config.Text = TabPage__Reader_Config.Text & TempString & vbCrLf
+            TB_Reader_Config.Text = TB_Reader_Config.Text & TempString & vbCrLf
 
-            TabPage__Reader_Config.Text = TabPage__Reader_Config.Text & vbCrLf
+            TB_Reader_Config.Text = TB_Reader_Config.Text & vbCrLf
 
             Get_Status_SIG_IN0(Version)
             GenStr_Status_SIG_IN0(Version, TempString)
-            TabPage__Reader_Config.Text = TabPage__Reader_Config.Text & TempString & vbCrLf
+            TB_Reader_Config.Text = TB_Reader_Config.Text & TempString & vbCrLf
 
             Get_Status_SIG_IN1(Version)
             GenStr_Status_SIG_IN1(Version, TempString)
-            TabPage__Reader_Config.Text = TabPage__Reader_Config.Text & TempString & vbCrLf
+            TB_Reader_Config.Text = TB_Reader_Config.Text & TempString & vbCrLf
 
-            TabPage__Reader_Config.Text = TabPage__Reader_Config.Text & vbCrLf
+            TB_Reader_Config.Text = TB_Reader_Config.Text & vbCrLf
 
             Get_Status_SIG_OUT0(Version)
             GenStr_Status_SIG_OUT0(Version, TempString)
-            TabPage__Reader_Config.Text = TabPage__Reader_Config.Text & TempString & vbCrLf
+            TB_Reader_Config.Text = TB_Reader_Config.Text & TempString & vbCrLf
 
             Get_Status_SIG_OUT1(Version)
             GenStr_Status_SIG_OUT1(Version, TempString)
-            TabPage__Reader_Config.Text = TabPage__Reader_Config.Text & TempString & vbCrLf
+            TB_Reader_Config.Text = TB_Reader_Config.Text & TempString & vbCrLf
 
-            TabPage__Reader_Config.Text = TabPage__Reader_Config.Text & vbCrLf
+            TB_Reader_Config.Text = TB_Reader_Config.Text & vbCrLf
 
             Get_BSP_send_LowBitFreq(Version)
             GenStr_BSP_send_LowBitFreq(Version, TempString)
-            TabPage__Reader_Config.Text = TabPage__Reader_Config.Text & TempString & vbCrLf
+            TB_Reader_Config.Text = TB_Reader_Config.Text & TempString & vbCrLf
 
-            TabPage__Reader_Config.Text = TabPage__Reader_Config.Text & vbCrLf
+            TB_Reader_Config.Text = TB_Reader_Config.Text & vbCrLf
 
             Get_Demodulation_Threshold(Version)
             GenStr_Demodulation_Threshold(Version, TempString)
-            TabPage__Reader_Config.Text = TabPage__Reader_Config.Text & TempString & vbCrLf
+            TB_Reader_Config.Text = TB_Reader_Config.Text & TempString & vbCrLf
 
-            TabPage__Reader_Config.Text = TabPage__Reader_Config.Text & vbCrLf
+            TB_Reader_Config.Text = TB_Reader_Config.Text & vbCrLf
 
             Get_External_RFM(Version)
             GenStr_External_RFM(Version, TempString)
-            TabPage__Reader_Config.Text = TabPage__Reader_Config.Text & TempString & vbCrLf
+            TB_Reader_Config.Text = TB_Reader_Config.Text & TempString & vbCrLf
 
         End If
     End Sub

@@ -190,7 +190,7 @@ Partial Public Class Cylator
         Dim ReaderStatus As String = ""
 
         ' DoEvents repaints the cleared box before the modal dialog opens.
-        TabPage__Reader_Config.Clear()
+        TB_Reader_Config.Clear()
         Application.DoEvents()
 
 
@@ -216,107 +216,107 @@ Partial Public Class Cylator
         ' the GenStr routines show as "Length Error".
         ReaderStatus = XMLd.SelectSingleNode("/MRD2_Status/Firmware_Version")?.InnerText
         Call Reader_Status.GenStr_Firmware_Version(ReaderStatus, RTS)
-        TabPage__Reader_Config.Text = RTS + vbCrLf
+        TB_Reader_Config.Text = RTS + vbCrLf
         ReaderStatus = XMLd.SelectSingleNode("/MRD2_Status/Protocol_Version")?.InnerText
         Call Reader_Status.GenStr_Protocol_Version(ReaderStatus, RTS)
-        TabPage__Reader_Config.Text += RTS + vbCrLf
+        TB_Reader_Config.Text += RTS + vbCrLf
         ReaderStatus = XMLd.SelectSingleNode("/MRD2_Status/Hardware_Type")?.InnerText
         Call Reader_Status.GenStr_HW_Type(ReaderStatus, RTS)
-        TabPage__Reader_Config.Text += RTS + vbCrLf
+        TB_Reader_Config.Text += RTS + vbCrLf
         ReaderStatus = XMLd.SelectSingleNode("/MRD2_Status/Build_Date_Time")?.InnerText
         Call Reader_Status.GenStr_Build_DateTime(ReaderStatus, RTS)
-        TabPage__Reader_Config.Text += RTS + vbCrLf
+        TB_Reader_Config.Text += RTS + vbCrLf
 
         ' The blank lines group related settings in the displayed text.
-        TabPage__Reader_Config.Text += vbCrLf
+        TB_Reader_Config.Text += vbCrLf
         ReaderStatus = XMLd.SelectSingleNode("/MRD2_Status/Serial_Number")?.InnerText
         Call Reader_Status.GenStr_Serialnumber(ReaderStatus, RTS)
-        TabPage__Reader_Config.Text += RTS + vbCrLf
+        TB_Reader_Config.Text += RTS + vbCrLf
 
-        TabPage__Reader_Config.Text += vbCrLf
+        TB_Reader_Config.Text += vbCrLf
         ReaderStatus = XMLd.SelectSingleNode("/MRD2_Status/Serial_Port_Speed")?.InnerText
         Call Reader_Status.GenStr_Serial_Port_Speed(ReaderStatus, RTS)
-        TabPage__Reader_Config.Text += RTS + vbCrLf
+        TB_Reader_Config.Text += RTS + vbCrLf
 
-        TabPage__Reader_Config.Text += vbCrLf
+        TB_Reader_Config.Text += vbCrLf
         ReaderStatus = XMLd.SelectSingleNode("/MRD2_Status/STAT_Pin_Mode")?.InnerText
         Call Reader_Status.GenStr_STAT_Signal_Mode(ReaderStatus, RTS)
-        TabPage__Reader_Config.Text += RTS + vbCrLf
+        TB_Reader_Config.Text += RTS + vbCrLf
 
-        TabPage__Reader_Config.Text += vbCrLf
+        TB_Reader_Config.Text += vbCrLf
         ' InnerText of the parent joins the child texts in document order. The 4-character fields
         ' written separately therefore come back as the one string GenStr expects. This holds only
         ' while the write order matches.
         ReaderStatus = XMLd.SelectSingleNode("/MRD2_Status/PWM_Timing")?.InnerText
         Call Reader_Status.GenStr_PWM_Timing(ReaderStatus, RTS)
-        TabPage__Reader_Config.Text += RTS + vbCrLf
+        TB_Reader_Config.Text += RTS + vbCrLf
 
         ReaderStatus = XMLd.SelectSingleNode("/MRD2_Status/PWM_RW_Timing")?.InnerText
         Call Reader_Status.GenStr_PWM_RW_Timing(ReaderStatus, RTS)
-        TabPage__Reader_Config.Text += RTS + vbCrLf
+        TB_Reader_Config.Text += RTS + vbCrLf
 
         ReaderStatus = XMLd.SelectSingleNode("/MRD2_Status/PPM_Timing")?.InnerText
         Call Reader_Status.GenStr_PPM_Timing(ReaderStatus, RTS)
-        TabPage__Reader_Config.Text += RTS + vbCrLf
+        TB_Reader_Config.Text += RTS + vbCrLf
 
         ReaderStatus = XMLd.SelectSingleNode("/MRD2_Status/BLC_HDXplus_Timing")?.InnerText
         Call Reader_Status.GenStr_BLC_HDXplus_Timing(ReaderStatus, RTS)
-        TabPage__Reader_Config.Text += RTS + vbCrLf
+        TB_Reader_Config.Text += RTS + vbCrLf
 
         ReaderStatus = XMLd.SelectSingleNode("/MRD2_Status/BLC_Auto_Timing")?.InnerText
         Call Reader_Status.GenStr_BLC_Auto_Timing(ReaderStatus, RTS)
-        TabPage__Reader_Config.Text += RTS + vbCrLf
+        TB_Reader_Config.Text += RTS + vbCrLf
 
-        TabPage__Reader_Config.Text += vbCrLf
+        TB_Reader_Config.Text += vbCrLf
         ReaderStatus = XMLd.SelectSingleNode("/MRD2_Status/Duration_Power_Burst_1")?.InnerText
         Call Reader_Status.GenStr_Duration_Powerburst1(ReaderStatus, RTS)
-        TabPage__Reader_Config.Text += RTS + vbCrLf
+        TB_Reader_Config.Text += RTS + vbCrLf
 
         ReaderStatus = XMLd.SelectSingleNode("/MRD2_Status/Duration_Power_Burst_2")?.InnerText
         Call Reader_Status.GenStr_Duration_Powerburst2(ReaderStatus, RTS)
-        TabPage__Reader_Config.Text += RTS + vbCrLf
+        TB_Reader_Config.Text += RTS + vbCrLf
 
-        TabPage__Reader_Config.Text += vbCrLf
+        TB_Reader_Config.Text += vbCrLf
         ReaderStatus = XMLd.SelectSingleNode("/MRD2_Status/Downlink_CRC_HDXplus")?.InnerText
         Call Reader_Status.GenStr_Downlink_CRC_HDXplus(ReaderStatus, RTS)
-        TabPage__Reader_Config.Text += RTS + vbCrLf
+        TB_Reader_Config.Text += RTS + vbCrLf
         ReaderStatus = XMLd.SelectSingleNode("/MRD2_Status/Uplink_CRC_HDXplus")?.InnerText
         Call Reader_Status.GenStr_Uplink_CRC_HDXplus(ReaderStatus, RTS)
-        TabPage__Reader_Config.Text += RTS + vbCrLf
+        TB_Reader_Config.Text += RTS + vbCrLf
 
-        TabPage__Reader_Config.Text += vbCrLf
+        TB_Reader_Config.Text += vbCrLf
         ReaderStatus = XMLd.SelectSingleNode("/MRD2_Status/Check_RW_DataCRC")?.InnerText
         Call Reader_Status.GenStr_Check_RW_DataCRC_ECM(ReaderStatus, RTS)
-        TabPage__Reader_Config.Text += RTS + vbCrLf
+        TB_Reader_Config.Text += RTS + vbCrLf
         ReaderStatus = XMLd.SelectSingleNode("/MRD2_Status/Check_MPT_DataBCC")?.InnerText
         Call Reader_Status.GenStr_Check_MPT_DataBCC_ECM(ReaderStatus, RTS)
-        TabPage__Reader_Config.Text += RTS + vbCrLf
+        TB_Reader_Config.Text += RTS + vbCrLf
 
-        TabPage__Reader_Config.Text += vbCrLf
+        TB_Reader_Config.Text += vbCrLf
         ReaderStatus = XMLd.SelectSingleNode("/MRD2_Status/Status_SIG_IN0")?.InnerText
         Call Reader_Status.GenStr_Status_SIG_IN0(ReaderStatus, RTS)
-        TabPage__Reader_Config.Text += RTS + vbCrLf
+        TB_Reader_Config.Text += RTS + vbCrLf
         ReaderStatus = XMLd.SelectSingleNode("/MRD2_Status/Status_SIG_IN1")?.InnerText
         Call Reader_Status.GenStr_Status_SIG_IN1(ReaderStatus, RTS)
-        TabPage__Reader_Config.Text += RTS + vbCrLf
+        TB_Reader_Config.Text += RTS + vbCrLf
 
-        TabPage__Reader_Config.Text += vbCrLf
+        TB_Reader_Config.Text += vbCrLf
         ReaderStatus = XMLd.SelectSingleNode("/MRD2_Status/Status_SIG_OUT0")?.InnerText
         Call Reader_Status.GenStr_Status_SIG_OUT0(ReaderStatus, RTS)
-        TabPage__Reader_Config.Text += RTS + vbCrLf
+        TB_Reader_Config.Text += RTS + vbCrLf
         ReaderStatus = XMLd.SelectSingleNode("/MRD2_Status/Status_SIG_OUT1")?.InnerText
         Call Reader_Status.GenStr_Status_SIG_OUT1(ReaderStatus, RTS)
-        TabPage__Reader_Config.Text += RTS + vbCrLf
+        TB_Reader_Config.Text += RTS + vbCrLf
 
-        TabPage__Reader_Config.Text += vbCrLf
+        TB_Reader_Config.Text += vbCrLf
         ReaderStatus = XMLd.SelectSingleNode("/MRD2_Status/Demodulation_Threshold")?.InnerText
         Call Reader_Status.GenStr_Demodulation_Threshold(ReaderStatus, RTS)
-        TabPage__Reader_Config.Text += RTS + vbCrLf
+        TB_Reader_Config.Text += RTS + vbCrLf
 
-        TabPage__Reader_Config.Text += vbCrLf
+        TB_Reader_Config.Text += vbCrLf
         ReaderStatus = XMLd.SelectSingleNode("/MRD2_Status/External_RFM")?.InnerText
         Call Reader_Status.GenStr_External_RFM(ReaderStatus, RTS)
-        TabPage__Reader_Config.Text += RTS + vbCrLf
+        TB_Reader_Config.Text += RTS + vbCrLf
 
     End Sub
 

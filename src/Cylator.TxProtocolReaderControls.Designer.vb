@@ -36,7 +36,7 @@ Partial Class Cylator
     Friend WithEvents Bit_Sequence_BSP1 As clsBit_Sequence_BSP
     Friend WithEvents TabPage_Reader_Status As System.Windows.Forms.TabPage
     Friend WithEvents Button_Get_Reader_Status As System.Windows.Forms.Button
-    Friend WithEvents TabPage__Reader_Config As System.Windows.Forms.TextBox
+    Friend WithEvents TB_Reader_Config As System.Windows.Forms.TextBox
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
     Friend WithEvents TB_MR_RX_Data As System.Windows.Forms.TextBox
     Friend WithEvents Label2 As System.Windows.Forms.Label

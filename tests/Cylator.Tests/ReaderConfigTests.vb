@@ -55,9 +55,9 @@ Public Class ReaderConfigTests
         Job(Sub(f)
                 Setup()
                 f.TabControl_Main.SelectedTab = f.TabPage_Reader_Status
-                f.TabPage__Reader_Config.Clear()
+                f.TB_Reader_Config.Clear()
                 f.Button_Get_Reader_Status.PerformClick()
-                Assert.Equal(GetText, f.TabPage__Reader_Config.Text)
+                Assert.Equal(GetText, f.TB_Reader_Config.Text)
             End Sub)
     End Sub
 
@@ -84,13 +84,13 @@ Public Class ReaderConfigTests
                         Dim at = shown.IndexOf(name)
                         shown = shown.Remove(at, shown.IndexOf(vbCrLf & vbCrLf, at) + 4 - at)
                     Next
-                    Assert.Equal(shown, f.TabPage__Reader_Config.Text)
+                    Assert.Equal(shown, f.TB_Reader_Config.Text)
 
                     ' A file without one of the elements shows a length error in its place.
                     doc.DocumentElement.RemoveChild(doc.SelectSingleNode("/MRD2_Status/Hardware_Type"))
                     doc.Save(path)
                     Assert.Empty(Answered(Sub() f.Button_Read_Reader_Status_from_XML.PerformClick(), f.OpenFileDialog1, path))
-                    Assert.Equal(shown.Replace("Hardware_Type:           " & T & "V2.1", "Length Error"), f.TabPage__Reader_Config.Text)
+                    Assert.Equal(shown.Replace("Hardware_Type:           " & T & "V2.1", "Length Error"), f.TB_Reader_Config.Text)
                 End Sub)
         Finally
             IO.File.Delete(path)
