@@ -214,7 +214,7 @@ Partial Public Class Cylator
 
     End Sub
 
-    Private Sub DataGridView1_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView_DSTAES_Bank3.CellContentClick
+    Private Sub DataGridView_DSTAES_Bank3_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView_DSTAES_Bank3.CellContentClick
 
     End Sub
 

@@ -18,7 +18,7 @@ Public Class Debug
     Private Sub TextBox_ReaderSim_DataFromHost_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox_ReaderSim_DataFromHost.TextChanged
         TextBox_ReaderSim_DataToHost.Text = Mid(TextBox_ReaderSim_DataFromHost.Text, 1, 2)
     End Sub
-    Private Sub Button1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button_ReaderSim_OpenFile.Click
+    Private Sub Button_ReaderSim_OpenFile_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button_ReaderSim_OpenFile.Click
         LoadData()
     End Sub
     Private Sub LoadData()

@@ -110,21 +110,21 @@ Public Class clsComWindow
 
         Dim Cadena As String = ""
         Dim Cadena_SByte As String = ""
-        For Each DGZ_Column As DataGridViewRow In DGV_SerPortCom.Rows
+        For Each DGV_Row As DataGridViewRow In DGV_SerPortCom.Rows
 
             Cadena_SByte = ""
-            Cadena = CStr(DGZ_Column.Cells(0).Value)
+            Cadena = CStr(DGV_Row.Cells(0).Value)
             For i As Integer = 1 To Len(Cadena) Step 2
                 Cadena_SByte += Mid(Cadena, i, 2) + " "
             Next
-            DGZ_Column.Cells(0).Value = Cadena_SByte
+            DGV_Row.Cells(0).Value = Cadena_SByte
 
             Cadena_SByte = ""
-            Cadena = CStr(DGZ_Column.Cells(1).Value)
+            Cadena = CStr(DGV_Row.Cells(1).Value)
             For i As Integer = 1 To Len(Cadena) Step 2
                 Cadena_SByte += Mid(Cadena, i, 2) + " "
             Next
-            DGZ_Column.Cells(1).Value = Cadena_SByte
+            DGV_Row.Cells(1).Value = Cadena_SByte
 
         Next
 
@@ -132,14 +132,14 @@ Public Class clsComWindow
 
     Public Sub ConcatBytes()
 
-        For Each DGZ_Column As DataGridViewRow In Me.DGV_SerPortCom.Rows
+        For Each DGV_Row As DataGridViewRow In Me.DGV_SerPortCom.Rows
 
             ' Cells of the placeholder row hold Nothing.
-            If DGZ_Column.Cells(0).Value IsNot Nothing Then
-                DGZ_Column.Cells(0).Value = DGZ_Column.Cells(0).Value.ToString().Replace(" ", "")
+            If DGV_Row.Cells(0).Value IsNot Nothing Then
+                DGV_Row.Cells(0).Value = DGV_Row.Cells(0).Value.ToString().Replace(" ", "")
             End If
-            If DGZ_Column.Cells(1).Value IsNot Nothing Then
-                DGZ_Column.Cells(1).Value = DGZ_Column.Cells(1).Value.ToString().Replace(" ", "")
+            If DGV_Row.Cells(1).Value IsNot Nothing Then
+                DGV_Row.Cells(1).Value = DGV_Row.Cells(1).Value.ToString().Replace(" ", "")
             End If
 
         Next
@@ -176,7 +176,7 @@ Public Class clsComWindow
     ''' <summary>
     ''' Runs on every repaint, so tooltips always follow the current cell text.
     ''' </summary>
-    Sub dataGridView1_CellFormatting(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles DGV_SerPortCom.CellFormatting
+    Sub DGV_SerPortCom_CellFormatting(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles DGV_SerPortCom.CellFormatting
 
         If DGV_SerPortCom.Columns("DGV_TX_Data") IsNot Nothing Then
 
@@ -258,10 +258,10 @@ Public Class clsComWindow
         If DGV_SerPortCom.Columns("DGV_RX_Data") IsNot Nothing Then
 
             If e.ColumnIndex = DGV_SerPortCom.Columns("DGV_RX_Data").Index AndAlso e.Value IsNot Nothing Then
-                Dim DGV_TX As DataGridViewCell = Me.DGV_SerPortCom.Rows(e.RowIndex).Cells(e.ColumnIndex)
-                DGV_TX.ToolTipText = ""
+                Dim DGV_RX As DataGridViewCell = Me.DGV_SerPortCom.Rows(e.RowIndex).Cells(e.ColumnIndex)
+                DGV_RX.ToolTipText = ""
                 ' The reply tooltip repeats the full cell text.
-                DGV_TX.ToolTipText = e.Value
+                DGV_RX.ToolTipText = e.Value
             End If
 
         End If
