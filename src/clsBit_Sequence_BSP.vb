@@ -14,7 +14,7 @@ Public Class clsBit_Sequence_BSP
     Public Event BitSequence_Changed()
 
     ''' <summary>
-    ''' Field order matches the concatenation order in BuildpProtocolString. Each field holds two
+    ''' Field order matches the concatenation order in BuildProtocolString. Each field holds two
     ''' hex digits or an empty string, and empty fields drop out of the frame. PowerPause carries
     ''' the low byte of Power Burst 1 and toffLowLSB the low byte of Power Burst 2.
     ''' </summary>
@@ -85,7 +85,7 @@ Public Class clsBit_Sequence_BSP
     ''' Assembles the hex frame, patches the length byte and appends the BCC. ClearProtocolData and
     ''' the field builders must have run first.
     ''' </summary>
-    Private Sub BuildpProtocolString()
+    Private Sub BuildProtocolString()
         Dim BCC As Integer
         Dim i As Integer
 
@@ -154,14 +154,14 @@ Public Class clsBit_Sequence_BSP
 
         Build_Command_Field_3()
 
-        BuildpProtocolString()
+        BuildProtocolString()
     End Sub
 
     Private Sub ClearProtocolData()
         Dim i As Integer
         ReDim Preserve pProtocolDataBytes.Data(21)
 
-        ' "01" is the fixed start byte. "00" is only a placeholder that BuildpProtocolString
+        ' "01" is the fixed start byte. "00" is only a placeholder that BuildProtocolString
         ' overwrites.
         pProtocolDataBytes.Start = "01"
         pProtocolDataBytes.CmdLength = "00"
@@ -195,10 +195,10 @@ Public Class clsBit_Sequence_BSP
     ''' </summary>
     Private Sub Build_Command_Field_1()
         Dim X As Integer
-        Dim Power_Burst_Timing_HB As Byte
-        Dim Power_Burst_Pause_Timing_HB As Byte
-        Dim Power_Burst_Timing_LB As Byte
-        Dim Power_Burst_Pause_Timing_LB As Byte
+        Dim Power_Burst_2_Timing_HB As Byte
+        Dim Power_Burst_1_Timing_HB As Byte
+        Dim Power_Burst_2_Timing_LB As Byte
+        Dim Power_Burst_1_Timing_LB As Byte
         Dim i As Integer
         Dim j As Integer
 
@@ -220,12 +220,12 @@ Public Class clsBit_Sequence_BSP
                     ' The 16-bit burst time is split into two bytes, high byte first: 50 gives
                     ' "00" then "32", 300 gives "01" then "2C". Values of 65536 or more are sent
                     ' as "FF FF", non-numeric or negative text as "??".
-                    Power_Burst_Pause_Timing_LB = CUInt(Textbox_Power_Burst_1_Timing.Text) And &HFF
+                    Power_Burst_1_Timing_LB = CUInt(Textbox_Power_Burst_1_Timing.Text) And &HFF
                     ' The mask leaves a multiple of 256, so the division is exact.
-                    Power_Burst_Pause_Timing_HB = (CUInt(Textbox_Power_Burst_1_Timing.Text) And &HFF00) / 256
+                    Power_Burst_1_Timing_HB = (CUInt(Textbox_Power_Burst_1_Timing.Text) And &HFF00) / 256
 
-                    pProtocolDataBytes.PowerBurst1 = Convert.ToString(Convert.ToByte(Power_Burst_Pause_Timing_HB), 16).PadLeft(2, "0").ToUpper
-                    pProtocolDataBytes.PowerPause = Convert.ToString(Convert.ToByte(Power_Burst_Pause_Timing_LB), 16).PadLeft(2, "0").ToUpper
+                    pProtocolDataBytes.PowerBurst1 = Convert.ToString(Power_Burst_1_Timing_HB, 16).PadLeft(2, "0").ToUpper
+                    pProtocolDataBytes.PowerPause = Convert.ToString(Power_Burst_1_Timing_LB, 16).PadLeft(2, "0").ToUpper
 
                 Else
                     pProtocolDataBytes.PowerBurst1 = "FF"
@@ -255,11 +255,11 @@ Public Class clsBit_Sequence_BSP
 
                     ' Same split as Burst 1, with the high byte in PowerBurst2 and the low byte in
                     ' toffLowLSB.
-                    Power_Burst_Timing_LB = CUInt(Textbox_Power_Burst_2_Timing.Text) And &HFF
-                    Power_Burst_Timing_HB = (CUInt(Textbox_Power_Burst_2_Timing.Text) And &HFF00) / 256
+                    Power_Burst_2_Timing_LB = CUInt(Textbox_Power_Burst_2_Timing.Text) And &HFF
+                    Power_Burst_2_Timing_HB = (CUInt(Textbox_Power_Burst_2_Timing.Text) And &HFF00) / 256
 
-                    pProtocolDataBytes.PowerBurst2 = Convert.ToString(Convert.ToByte(Power_Burst_Timing_HB), 16).PadLeft(2, "0").ToUpper
-                    pProtocolDataBytes.toffLowLSB = Convert.ToString(Convert.ToByte(Power_Burst_Timing_LB), 16).PadLeft(2, "0").ToUpper
+                    pProtocolDataBytes.PowerBurst2 = Convert.ToString(Power_Burst_2_Timing_HB, 16).PadLeft(2, "0").ToUpper
+                    pProtocolDataBytes.toffLowLSB = Convert.ToString(Power_Burst_2_Timing_LB, 16).PadLeft(2, "0").ToUpper
 
                 Else
                     pProtocolDataBytes.PowerBurst2 = "FF"
