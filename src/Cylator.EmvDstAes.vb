@@ -665,7 +665,7 @@ Partial Public Class Cylator
         ' A new object per call means no settings carry over from an earlier command.
         Dim ClsAS3953_Protocol As New clsBSP_Protocol
 
-        ClsAS3953_Protocol.Timing = &H4
+        ClsAS3953_Protocol.Timing = clsBSP_Protocol.Timing_BLC_AUTO_SOF_EOF
         ClsAS3953_Protocol.Expected_RX_Bytes = Expected_RX_Bytes
         ClsAS3953_Protocol.PB2_used = PB2_used
         ClsAS3953_Protocol.Data_used = True
