@@ -11,7 +11,6 @@ Partial Public Class Cylator
         Dim CRC16 As String = ""
         Dim stringLength As Integer
         Dim uplinkData As String
-        Dim byteIndex As Integer
 
         uplinkData = TB_DSTAES_Transponder_Uplink.Text               'no CRC yet (only if a transponder is detected)
         ' There are two hex characters per byte. An odd character count is rounded by the
@@ -322,8 +321,6 @@ Partial Public Class Cylator
 
         Dim TX_String As String = "010483E30101"
         Dim RX_String As String
-        Dim Reader_TX_Data_Structure(100) As Byte
-        Dim Reader_RX_Data_Structure(100) As Byte
 
         RX_String = ""
 

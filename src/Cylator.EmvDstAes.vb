@@ -400,7 +400,6 @@ Partial Public Class Cylator
 
     Private Sub Update_DSTAES_Fields()
         Dim DSTAES_Transponder_Downlink As String = ""
-        Dim DSTAES_Transponder_Uplink As String = ""
         Dim DSTAES_Reader_ExpectedBytes As Integer
         Dim DSTAES_BankNumber As Byte
         Dim DSTAES_PageNumber As Byte

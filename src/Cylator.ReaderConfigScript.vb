@@ -15,7 +15,6 @@ Partial Public Class Cylator
 
     Private Sub Button_Write_Reader_Status_to_File_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Write_Reader_Status_to_XML.Click
 
-        Dim RTS As String = ""
         Dim ReaderStatus As String = ""
 
         Dim xmlsettings As New XmlWriterSettings

@@ -460,7 +460,6 @@ Module Utility
     Public Function HexNibbleToBin(ByVal InputData As String, ByVal Length As Integer) As String
         'Convert Hex to Binary
         Dim BinData As String = ""
-        Dim TempHex As String = ""
 
         ' Each digit becomes 4 bits, least significant first, in input order, with no pair swap.
         ' Unknown characters are skipped.
@@ -691,7 +690,6 @@ Module Utility
 
     Public Function Calc_DSTAES_CRC_16(ByVal Protocol_Hex As String) As String
         'Check CRC Register (CRC 16 bit - DST AES)
-        Dim Checksum As String = ""
         Dim loop1 As Integer
         Dim IndVal As Long
         Dim StrIn As String
@@ -799,7 +797,6 @@ Module Utility
     Public Function BinToLOTChar(ByVal Value As String) As String
 
         'Convert Binary to Decimal
-        Dim StrOut As String = ""
         Dim Ch As String
         Dim IntVal As Integer = 0
 

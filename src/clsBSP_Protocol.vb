@@ -101,14 +101,12 @@ Public Class clsBSP_Protocol
     End Property
     Public Sub ConstructReaderCommand()
         Dim ChecksumChar As String
-        Dim LengthDec, CommandByteDec1, CommandByteDec2, CommandByteDec3, BCCinDec As Byte
+        Dim LengthDec, CommandByteDec1, CommandByteDec2 As Byte
         Dim ByteCount As Integer
         ' Construct complete command in pReaderCommand, which starts again from the start byte
         LengthDec = 4   'initialise the length for the standard 4 bytes CMDbyte1,2&3, #RBytes
         CommandByteDec1 = 0
         CommandByteDec2 = 0
-        CommandByteDec3 = 0
-        BCCinDec = 0
         'CMDbyte1 will contain BSP receiver options: PB1, PB2 present?, data included?, read or write?
         If pPB1_used Then LengthDec = LengthDec + 2
         If pPB2_used Then LengthDec = LengthDec + 2

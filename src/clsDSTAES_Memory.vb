@@ -603,13 +603,12 @@ Public Class clsDSTAES_Memory
         Dim LockData, ProgReply, StatCode, StatusByte As String
         Dim Lock_Bits As Byte           ' 4 bits Lock bits are relevant
         Dim Row As Integer
-        Dim BytesError, Attempt As Boolean
+        Dim Attempt As Boolean
         Dim Pagecol, Statuscol As Color
         Dim Col As Integer
 
         LockData = ""
         ProgReply = ""
-        BytesError = False
         Attempt = False
         Lock_Bits = &H0
 
@@ -752,13 +751,12 @@ Public Class clsDSTAES_Memory
         Dim LockData, ProgReply, StatCode, StatusByte As String
         Dim Lock_Bits As Byte           ' 4 bits Lock bits are relevant
         Dim Row As Integer
-        Dim BytesError, Attempt As Boolean
+        Dim Attempt As Boolean
         Dim Pagecol, Statuscol As Color
         Dim Col As Integer
 
         LockData = ""
         ProgReply = ""
-        BytesError = False
         Attempt = False
         Lock_Bits = &H0
 

@@ -174,7 +174,7 @@ Public Class clsECM_Response_Display_short
     End Sub
 
     Private Sub CheckRXBCC()
-        Dim k, Summe, BCC As Integer
+        Dim k, Summe As Integer
         Summe = 0
         For k = 3 To Len(TextBox_RX_from_Reader.Text) - 2 Step 2
             Summe = Summe Xor Utility.HexToByte(Mid(TextBox_RX_from_Reader.Text, k, 2))

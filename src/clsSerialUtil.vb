@@ -45,15 +45,11 @@ Public Class clsSerialUtil
     End Property
 
     Function Send_Receive_COM(ByVal Send_Buffer As String, ByVal Chars_expected As Integer, ByVal Receive_Delay As Single, ByRef Receive_Buffer As String) As Boolean
-        Dim Chars_to_Read As Integer = 0
         Dim Data_Received As Boolean
-        Dim RBuffer, RBuffer_tmp As String
-        Dim Timeout As Integer
+        Dim RBuffer As String
         Dim Timer As DateTime
-        Dim ReaderInfo As New clsReaderInfo
         Dim Port_OK As Boolean
         Dim Code_allowes As Boolean = False
-        Timeout = 0
         Data_Received = False
         RBuffer = ""
 
@@ -165,19 +161,11 @@ Public Class clsSerialUtil
     ''' </summary>
     Function Send_Receive_Bin_COM(ByVal Send_Buffer() As Byte, ByVal BytesToWrite As Integer, ByVal Receive_Delay As Single, ByRef Receive_Buffer() As Byte) As Boolean
         Dim Length As Integer
-        Dim Chars_to_Read As Integer = 0
-        Dim Data_Received As Boolean
-        Dim RBuffer, RBuffer_tmp As String
-        Dim Timeout As Integer
         Dim Timer As DateTime
         Dim Count As Object
-        Dim ReaderInfo As New clsReaderInfo
         Dim Port_OK As Boolean
         Dim Code_allowes As Boolean = False
         Dim HAL As Integer
-        Timeout = 0
-        Data_Received = False
-        RBuffer = ""
         Dim StrTmp As String = ""
         ' Hex dump of the frame for the debug form. It covers bytes 0 to Send_Buffer(1) + 2, so
         ' Send_Buffer(1) = 4 dumps 7 bytes, and the array must be at least that long.
@@ -294,19 +282,11 @@ Public Class clsSerialUtil
     ''' </summary>
     Function Send_Receive_Bin_COM_Script(ByVal Send_Buffer() As Byte, ByVal BytesToWrite As Integer, ByVal Receive_Delay As Single, ByRef Receive_Buffer() As Byte) As Boolean
         Dim Length As Integer
-        Dim Chars_to_Read As Integer = 0
-        Dim Data_Received As Boolean
-        Dim RBuffer, RBuffer_tmp As String
-        Dim Timeout As Integer
         Dim Timer As DateTime
         Dim Count As Object
-        Dim ReaderInfo As New clsReaderInfo
         Dim Port_OK As Boolean
         Dim Code_allowes As Boolean = False
         Dim HAL As Integer
-        Timeout = 0
-        Data_Received = False
-        RBuffer = ""
 
         If Port.PortName.StartsWith("COM") And IsNumeric(Mid(Port.PortName, 4)) Then           'Port valid?
             If Not Port.IsOpen Then                                                     'Port not open: Open Port.
@@ -408,19 +388,12 @@ Public Class clsSerialUtil
     ''' </summary>
     Function Receive_Bin_COM(ByRef Receive_Buffer() As Byte) As Boolean
         Dim Length As Integer
-        Dim Chars_to_Read As Integer = 0
-        Dim Data_Received As Boolean
-        Dim RBuffer As String
         Dim DataReceiveIsActive As Boolean = False
-        Dim Timeout As Integer = 0
         Dim Timer As DateTime
         Dim Count As Object
-        Dim ReaderInfo As New clsReaderInfo
         Dim Port_OK As Boolean
         Dim HAL As Integer
 
-        Data_Received = False
-        RBuffer = ""
         If Port.PortName.StartsWith("COM") And IsNumeric(Mid(Port.PortName, 4)) Then           'Port valid?
             If Not Port.IsOpen Then                                                     'Port not open: Open Port.
                 Try
@@ -542,7 +515,6 @@ Public Class clsSerialUtil
 
     Private Sub CB_Comport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CB_Comport.Click
         Dim PortDescriptions As New Dictionary(Of String, String)
-        Dim lvDevices As New Windows.Forms.ListView
         Dim error1 As Boolean = False
         Dim commands As Management.ManagementObjectCollection
         Dim PortNames As String()
