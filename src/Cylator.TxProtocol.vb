@@ -155,18 +155,6 @@ Partial Public Class Cylator
     End Sub
 
     Private Sub FillAllHostProtocolFields()
-        Dim ProtocolBytes As Object = Legacy_Cylator_LMP1.ProtocolBytes
-        Select Case SelectedProtocol
-            Case ProtocolType.LegacyMR
-                ProtocolBytes = Legacy_Cylator_LMP1.ProtocolBytes
-            Case ProtocolType.BitSequence
-                ProtocolBytes = Bit_Sequence_BSP1.ProtocolBytes
-            Case ProtocolType.EasyCodeMode
-                ProtocolBytes = Easy_Code_Mode1.ProtocolBytes
-            Case ProtocolType.SetupMode
-                ProtocolBytes = Setup_Mode1.ProtocolBytes
-        End Select
-
         ' SelectedProtocol must be set before this call. A value outside the four cases leaves
         ' TB_MR_TX_Data unchanged.
         Select Case SelectedProtocol

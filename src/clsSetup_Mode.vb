@@ -28,12 +28,6 @@ Public Class clsSetup_Mode
     End Structure
     Private Registers As New List(Of structRegister)
 
-    Public ReadOnly Property ProtocolBytes() As clsLegacy_Cylator_LMP.structProtocolData
-        Get
-            Return pProtocolDataBytes
-        End Get
-    End Property
-
     Public ReadOnly Property ProtocolString() As String
         Get
             Return pProtocolString
@@ -42,8 +36,8 @@ Public Class clsSetup_Mode
 
     ''' <summary>
     ''' The reply between the length byte and the BCC, as hex. Setup replies carry no status byte.
-    ''' A write is acknowledged with 01 (Cylator.DstAesMemoryEsr.vb, DSTAES_Setup_SOF_Pattern); a read is decoded
-    ''' for the selected register.
+    ''' A write is acknowledged with 01 (Cylator.DstAesMemoryEsr.vb, DSTAES_Setup_SOF_Pattern); a
+    ''' read is decoded for the selected register.
     ''' </summary>
     Public WriteOnly Property ReturnValues() As String
         Set(ByVal value As String)
