@@ -281,12 +281,6 @@ Public Class clsECM_Response_Display_short
                 Else
                     TextBox_Data1.BackColor = SystemColors.Window
                 End If
-                'Data Status 1 Brown Out
-                If CLng(TextBox_Status1.Text) And 8 Then
-                    TextBox_Data1.BackColor = Color.Tomato
-                Else
-                    TextBox_Data1.BackColor = SystemColors.Window
-                End If
                 DispData1(Mid(TextBox_RX_from_Reader.Text, 9, 4), "CRC")
                 DispData2(Mid(TextBox_RX_from_Reader.Text, 13, 16), "ID")
 
